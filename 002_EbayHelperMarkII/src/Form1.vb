@@ -1,0 +1,680 @@
+Imports System.IO
+Imports System.Net
+Imports System.Xml.Serialization
+
+Public Class Form1
+    Dim TemplatesPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\Templates"
+    Dim Prices As New SortedList(Of String, String)
+
+    Public aform2 As Form2
+
+    Public Sub New() 'Constructor
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+        'MS HTML Editor Set up
+        txtDescription.LicenseKey = "YOUR_LICENSE_KEY"
+        txtDescription.ShowEditorModeToolbar = True
+        txtDescription.ShowFormattingToolbar = True
+        txtDescription.ShowStandardToolbar = True
+
+
+        If Not Directory.Exists(TemplatesPath) Then
+            InitializeAndDownloadAllTemplates()
+        End If
+
+    End Sub
+
+
+    Private Sub TabPage1_Click(sender As Object, e As EventArgs) Handles TabPage1.Click
+
+    End Sub
+
+    Private Sub InitializeAndDownloadAllTemplates()
+        Directory.CreateDirectory(TemplatesPath)
+        DownloadAllTemplates()
+    End Sub
+
+    Private Sub DownloadAllTemplates()
+
+        Dim FileDownloader1 As New WebClient
+        FileDownloader1.DownloadFile("Http://www.templates-host.example/ItemTemplates/TemplatesList.txt", TemplatesPath & "\TemplatesList.txt")
+        Dim sreader As New StreamReader(My.Settings.TemplateDirectory & "\TemplatesList.txt")
+        Dim form4 As New Form4
+        form4.Show()
+        While Not sreader.EndOfStream
+            Dim results() As String = sreader.ReadLine.Split(",")
+            FileDownloader1.Credentials = New NetworkCredential("ftp_user", "YOUR_FTP_PASSWORD")
+            Dim localFile As String = ResolveInFolder(TemplatesPath, results(0) & ".xtp")
+            If localFile IsNot Nothing Then
+                FileDownloader1.DownloadFile("Http://www.templates-host.example/ItemTemplates/" & results(0) & ".xtp", localFile)
+            End If
+            form4.ProgressBar1.Value += 1
+            If form4.ProgressBar1.Value = 100 Then
+                form4.ProgressBar1.Value = 0
+            End If
+        End While
+
+        form4.Close()
+    End Sub
+
+    Private Shared Function ResolveInFolder(baseFolder As String, fileName As String) As String
+        Dim basePath As String = Path.GetFullPath(baseFolder)
+        Dim fullPath As String = Path.GetFullPath(Path.Combine(basePath, fileName))
+        If Not basePath.EndsWith(Path.DirectorySeparatorChar) Then
+            basePath &= Path.DirectorySeparatorChar
+        End If
+        If fullPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase) Then
+            Return fullPath
+        End If
+        Return Nothing
+    End Function
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Location = New Point(0, 0)
+
+        For Each category As String In My.Settings.GeneralCategories
+            cmbCategory.Items.Add(category)
+        Next
+
+        For Each condition As String In My.Settings.eBayConditions
+            cmbeBayCondition.Items.Add(condition)
+        Next
+
+        For Each category As String In My.Settings.eBayCategories
+            cmbeBayCategory.Items.Add(category)
+        Next
+        For Each category As String In My.Settings.eBayStoreCategories
+            cmbeBayStoreCategory.Items.Add(category)
+        Next
+
+        For Each categories As String In My.Settings.WebsiteCategories
+            cmbWebsiteCategories.Items.Add(categories)
+        Next
+
+        For Each item As String In My.Settings.ReverbCategories
+            cmbReverbCategory.Items.Add(item)
+        Next
+
+        For Each policy As String In My.Settings.eBayShippingPolicies
+            cmbeBayShippingPolicy.Items.Add(policy)
+        Next
+        For Each policy As String In My.Settings.ReverbShippingPolicies
+            cmbReverbShippingPolicy.Items.Add(policy)
+        Next
+
+        aform2 = New Form2
+        aform2.Show()
+
+    End Sub
+
+
+    Private Sub TabPage2_Click(sender As Object, e As EventArgs) Handles TabPage2.Click
+
+    End Sub
+
+    Private Sub TabPage3_Click(sender As Object, e As EventArgs) Handles TabPage3.Click
+
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles chkWebsiteEnabled.CheckedChanged
+
+    End Sub
+
+
+    Private Sub OpenFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
+
+    End Sub
+
+    Sub dostuff()
+    End Sub
+
+
+    Private Sub btnSelect24Photos_Click(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Friend Sub UploadImagesAndCreateFiles(nonselecteditems As List(Of String), selecteditems As List(Of String))
+
+    End Sub
+
+    Private Function GetMovedAddress(address As String) As String
+
+    End Function
+
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+
+    End Sub
+
+    Sub InitializeFiles()
+
+
+    End Sub
+
+    Function CreateWebsiteCategories(chosenfield As String) As String
+
+
+    End Function
+
+
+    Sub WriteProperties()
+
+    End Sub
+
+
+    Sub Writeimages(images() As String, otherimages() As String)
+
+
+    End Sub
+
+    Sub WriteSpecifics()
+
+    End Sub
+
+    Private Sub cmbCategory_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCategory.SelectedIndexChanged
+
+        Select Case cmbCategory.Text
+
+            Case "Accessories"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = "Woodwind Parts And Accessories~47097"
+                cmbeBayStoreCategory.Text = "Other Items~4578835017"
+                cmbReverbCategory.Text = "Band And Orchestra - Woodwind Accessories"
+                cmbReverbShippingPolicy.Text = "2836~Woodwind Accessories"
+
+            Case "Alto/Tenor/Baritone Horns"
+
+                cmbWebsiteCategories.Text = "Euphoniums"
+                cmbeBayCategory.Text = "Baritones~179014"
+                cmbeBayStoreCategory.Text = "Euphonia~13737977"
+                cmbReverbCategory.Text = "Band And Orchestra - Baritone"
+                cmbReverbShippingPolicy.Text = "2851~Euphoniums"
+
+            Case "Bassoons"
+
+                cmbWebsiteCategories.Text = "Bassoons"
+                cmbeBayCategory.Text = "Bassoons~16227"
+                cmbeBayStoreCategory.Text = "Bassoons~13737982"
+                cmbReverbCategory.Text = "Band And Orchestra - Bassoons"
+                cmbReverbShippingPolicy.Text = "2849~Bassoons"
+
+
+            Case "Brass Accessories"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = "Brass Parts & Accessories~41398"
+                cmbeBayStoreCategory.Text = "Brass Mouthpieces And Accessories~4578832017"
+                cmbReverbCategory.Text = "Band And Orchestra - Brass Accessories"
+                cmbReverbShippingPolicy.Text = "2852~Brass Accessories"
+
+            Case "Cable"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+
+            Case "Cellos"
+
+                cmbWebsiteCategories.Text = "Violins"
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = "Cellos"
+                cmbReverbCategory.Text = "Other Items~4578835017"
+                cmbReverbShippingPolicy.Text = ""
+            Case "Clarinets/Basset horns"
+
+                cmbWebsiteCategories.Text = "Bb Clarinets"
+                cmbeBayCategory.Text = "Clarinets~47096"
+                cmbeBayStoreCategory.Text = "Clarinets~13737977"
+                cmbReverbCategory.Text = "Band And Orchestra - Clarinets"
+                cmbReverbShippingPolicy.Text = "2846~Clarinets"
+
+            Case "Euphoniums/Baritones/Tenor Horns"
+
+                cmbWebsiteCategories.Text = "Euphoniums"
+                cmbeBayCategory.Text = "Baritones~159943"
+                cmbeBayStoreCategory.Text = "Euphonia~13737979"
+                cmbReverbCategory.Text = "Band And Orchestra - Baritone"
+                cmbReverbShippingPolicy.Text = "2851~Euphoniums"
+
+
+            Case "Flutes/Piccolos"
+
+                cmbWebsiteCategories.Text = "C Flutes"
+                cmbeBayCategory.Text = "Flutes~10183"
+                cmbeBayStoreCategory.Text = "Flutes~13737976"
+                cmbReverbCategory.Text = "Band And Orchestra - Flutes"
+                cmbReverbShippingPolicy.Text = "2845~Flutes"
+
+
+            Case "French horns"
+
+                cmbWebsiteCategories.Text = "Double French Horns"
+                cmbeBayCategory.Text = "French Horns~16215"
+                cmbeBayStoreCategory.Text = "French Horns~13737980"
+                cmbReverbCategory.Text = "Band And Orchestra - French Horns"
+                cmbReverbShippingPolicy.Text = "2842~French Horns"
+
+            Case "Guitar Accessories"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Keyboard Accessories"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Lighting"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Merch"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Metronomes"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Misc"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Music Stands"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Musical Keyboards"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Oboes"
+
+                cmbWebsiteCategories.Text = "Oboes"
+                cmbeBayCategory.Text = "Oboes~112678"
+                cmbeBayStoreCategory.Text = "Oboes~13737981"
+                cmbReverbCategory.Text = "Band And Orchestra - Oboes"
+                cmbReverbShippingPolicy.Text = "2847~Oboes"
+            Case "Oboes/English Horns"
+
+                cmbWebsiteCategories.Text = "Oboes"
+                cmbeBayCategory.Text = "Oboes~112678"
+                cmbeBayStoreCategory.Text = "Oboes~13737981"
+                cmbReverbCategory.Text = "Band And Orchestra - Oboes"
+                cmbReverbShippingPolicy.Text = "2847~Oboes"
+            Case "Pianica"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Saxophones"
+
+                cmbWebsiteCategories.Text = "Alto Saxophones"
+                cmbeBayCategory.Text = "Saxophones~16231"
+                cmbeBayStoreCategory.Text = "Saxophones~13737973"
+                cmbReverbCategory.Text = "Band And Orchestra - Saxophones"
+                cmbReverbShippingPolicy.Text = "2848~Saxophones"
+            Case "String Accessories"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Trombones"
+
+                cmbWebsiteCategories.Text = "Tenor Trombones"
+                cmbeBayCategory.Text = "Trombones~16216"
+                cmbeBayStoreCategory.Text = "Trombones~13737975"
+                cmbReverbCategory.Text = "Band And Orchestra - Trombones"
+                cmbReverbShippingPolicy.Text = "2843~Trombones"
+            Case "Trumpets/Cornets/Flugelhorns"
+
+                cmbWebsiteCategories.Text = "Bb Trumpets"
+                cmbeBayCategory.Text = "Trumpets~16214"
+                cmbeBayStoreCategory.Text = "Trumpets, Cornets, Flugelhorns~13737974"
+                cmbReverbCategory.Text = "Band And Orchestra - Trumpets"
+                cmbReverbShippingPolicy.Text = "2841~Trumpets"
+            Case "Tubas/Sousaphones"
+
+                cmbWebsiteCategories.Text = "Tubas"
+                cmbeBayCategory.Text = "Tubas~179015"
+                cmbeBayStoreCategory.Text = "Tubas~13737978"
+                cmbReverbCategory.Text = "Band And Orchestra - Tubas"
+                cmbReverbShippingPolicy.Text = "2844~Tubas"
+            Case "Violas"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Violins"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = ""
+                cmbeBayStoreCategory.Text = ""
+                cmbReverbCategory.Text = ""
+            Case "Woodwind Accessories"
+
+                cmbWebsiteCategories.Text = ""
+                cmbeBayCategory.Text = "Woodwind Parts And Accessories~47097"
+                cmbeBayStoreCategory.Text = "Woodwind Mouthpieces And Accessories~4578833017"
+                cmbReverbCategory.Text = "Band And Orchestra - Woodwind Accessories"
+                cmbReverbShippingPolicy.Text = "2836~Woodwind Accessories"
+        End Select
+
+
+    End Sub
+
+    Private Sub cmbeBayCondition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbeBayCondition.SelectedIndexChanged
+        Select Case cmbeBayCondition.Text.Substring(5)
+
+            Case "New"
+                txteBayConditionDescription.Text = "This instrument Is brand New in the manufacturer's packaging and has never been played."
+                cmbReverbCondition.Text = "New"
+            Case "Certified - Refurbished"
+                txteBayConditionDescription.Text = "This instrument is completely as new and has been quality-control checked by our technical staff. Includes a two-year warranty through eBay."
+                cmbReverbCondition.Text = "Mint"
+            Case "Open Box"
+                txteBayConditionDescription.Text = "This instrument is a demo or display model and is like new. Includes a two year warranty serviced through our shop."
+                cmbReverbCondition.Text = "Mint"
+            Case "Manufacturer refurbished"
+                txteBayConditionDescription.Text = ""
+                cmbReverbCondition.Text = "Excellent"
+            Case "Seller refurbished"
+                txteBayConditionDescription.Text = "This instrument has had a full overhaul in our shop that includes complete replacement of pads for woodwind instruments, dedenting as appropriate for brass instruments, oiling and professional setup. "
+                cmbReverbCondition.Text = "Excellent"
+
+            Case "Used"
+                txteBayConditionDescription.Text = "Just serviced in our shop! This instrument is in excellent playing condition."
+                cmbReverbCondition.Text = "Excellent"
+
+            Case "For parts or not working"
+                txteBayConditionDescription.Text = "This instrument is not represented as being in working condition and may be missing parts. Please see photos and ask questions before bidding."
+        End Select
+    End Sub
+
+    Function GetLogoString(Brand As String) As String
+
+    End Function
+
+    Private Sub TabPage2_Enter(sender As Object, e As EventArgs) Handles TabPage2.Enter
+
+        'Set Ebay Description
+        txteBayDescription.Text = txtDescription.BodyHTML
+
+        'Set Ebay Title
+        txtTitle.Text = txtName.Text
+
+        'Set Ebay Pricing
+
+        Dim webprice As Double
+        Try 'There's a price...
+            txteBayPrice.Text = CInt(CInt(txtWebsitePrice.Text) * 1.1).ToString
+
+        Catch ex As Exception 'Web price is empty
+            MsgBox("Please add a price!")
+            TabPage1.Focus()
+            Return
+        End Try
+
+        webprice = CDbl(txtWebsitePrice.Text)
+
+        'Set Ebay Shipping Policy
+
+        Select Case cmbWebsiteCategories.Text
+
+
+            Case "A Clarinets", "Bb Clarinets", "C Flutes", "Eb Clarinets", "English Horns", "Oboes", "Piccolos"
+
+                If webprice < 1500 Then
+                    cmbeBayShippingPolicy.Text = "Small1500~90629354021"
+                ElseIf webprice < 3000 Then
+                    cmbeBayShippingPolicy.Text = "Small3000~90629378021"
+                ElseIf webprice < 5000 Then
+                    cmbeBayShippingPolicy.Text = "Small5000~90629388021"
+                Else
+                    cmbeBayShippingPolicy.Text = "Small10000~90629407021"
+                End If
+
+            Case "Alto Clarinets/Basset Horns", "Alto Saxophones", "Bb Trumpets", "C Trumpets", "Cornets", "Flugelhorns", "Harmony Flutes", "Harmony Trumpets", "Soprano Saxophones"
+
+                If webprice < 1500 Then
+                    cmbeBayShippingPolicy.Text = "Medium1500~90629414021"
+                ElseIf webprice < 3000 Then
+                    cmbeBayShippingPolicy.Text = "Medium3000~90629424021"
+                ElseIf webprice < 5000 Then
+                    cmbeBayShippingPolicy.Text = "Medium5000~90629430021"
+                Else
+                    cmbeBayShippingPolicy.Text = "Medium10000~248823074021"
+                End If
+
+
+            Case "Alto Horns", "Baritone Horns", "Bass Clarinets", "Bass Trombones", "Bassoons", "Double French Horns", "Double Horns", "Euphoniums", "Marching Brass", "Single French Horns", "Tenor Horns", "Tenor Saxophones", "Tenor Trombones", "Triple French Horns"
+                If webprice < 1500 Then
+                    cmbeBayShippingPolicy.Text = "Large1500~90629524021"
+                ElseIf webprice < 3000 Then
+                    cmbeBayShippingPolicy.Text = "Large3000~90629533021"
+                ElseIf webprice < 5000 Then
+                    cmbeBayShippingPolicy.Text = "Large5000~90629544021"
+                Else
+                    cmbeBayShippingPolicy.Text = "Large10000~90629502021"
+                End If
+
+
+            Case "Baritone Saxophones", "Contra Alto/Bass Clarinets", "Sarrusophones"
+                If webprice < 1500 Then
+                    cmbeBayShippingPolicy.Text = "Huge1500~90629565021"
+                ElseIf webprice < 3000 Then
+                    cmbeBayShippingPolicy.Text = "Huge3000~90629571021"
+                ElseIf webprice < 5000 Then
+                    cmbeBayShippingPolicy.Text = "Huge5000~90629577021"
+                Else
+                    cmbeBayShippingPolicy.Text = "Huge10000~90629589021"
+                End If
+            Case "Sousaphones", "Tubas"
+                If webprice < 1500 Then
+                    cmbeBayShippingPolicy.Text = "Gigantic1500~90629599021"
+                ElseIf webprice < 3000 Then
+                    cmbeBayShippingPolicy.Text = "Gigantic3000~90629611021"
+                ElseIf webprice < 5000 Then
+                    cmbeBayShippingPolicy.Text = "Gigantic5000~90629619021"
+                Else
+                    cmbeBayShippingPolicy.Text = "Gigantic10000~90629623021"
+                End If
+        End Select
+
+
+    End Sub
+
+    Private Sub TabPage4_Enter(sender As Object, e As EventArgs) Handles TabPage4.Enter
+        Dim rbrand As String
+        If txtBrand.Text = "Conn" Then
+            rbrand = "C.G. Conn"
+        ElseIf txtBrand.Text = "Selmer Paris" Then
+            rbrand = "Selmer-Paris"
+        Else
+            rbrand = txtBrand.Text
+        End If
+
+        txtReverbMake.Text = rbrand
+        txtReverbModel.Text = txtModel.Text
+        txtReverbPrice.Text = txteBayPrice.Text
+        txtReverbTitle.Text = txtTitle.Text
+    End Sub
+
+    Private Sub TabPage3_Enter(sender As Object, e As EventArgs) Handles TabPage3.Enter
+
+    End Sub
+
+    Private Sub txtDescription_LostFocus(sender As Object, e As EventArgs)
+        txtDescription.BodyHTML = txtDescription.BodyHTML.Replace(vbCr, " ")
+        txtDescription.BodyHTML = txtDescription.BodyHTML.Replace(vbCrLf, " ")
+        txtDescription.BodyHTML = txtDescription.BodyHTML.Replace(vbLf, " ")
+        If RadioButton2.Checked = True Then
+            txtDescription.BodyHTML = txtDescription.BodyHTML.Replace(",", "")
+        End If
+    End Sub
+
+    Private Sub txtBrand_LostFocus(sender As Object, e As EventArgs) Handles txtBrand.LostFocus
+
+    End Sub
+
+    Private Sub chkHistoric_CheckedChanged(sender As Object, e As EventArgs) Handles chkHistoric.CheckedChanged
+        If chkHistoric.Checked Then
+            cmbeBayCondition.Text = "7000 For parts or not working"
+            txteBayConditionDescription.Text = "As this instrument is historically interesting we have chosen to not do restoration work on it and leave that to the eventual owner. Instrument will likely need pad and keywork to be playable. Please see photos for condition."
+            cmbReverbCondition.Text = "Non Functioning"
+        End If
+    End Sub
+
+    Private Sub TabPage1_Leave(sender As Object, e As EventArgs) Handles TabPage1.Leave
+
+    End Sub
+
+    Private Sub MstHtmlEditor1_HtmlChanged(sender As Object, e As EventArgs)
+
+    End Sub
+
+
+    Private Sub btnSelect24Photos_ClientSizeChanged(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs)
+        aform2.ReloadTemplates()
+    End Sub
+
+    Private Sub TabPage5_Enter(sender As Object, e As EventArgs) Handles TabPage5.Enter
+    End Sub
+
+    Private Sub btnSaveTemplate_Click(sender As Object, e As EventArgs) Handles btnSaveTemplate.Click
+        Dim template As New Template
+        'Write all data from fields into the template
+        template.TemplateName = txtTemplateName.Text
+        template.BodyMaterial = txtBodyMaterial.Text
+        template.BellMaterial = txtBellMaterial.Text
+        template.Brand = txtBrand.Text
+        template.Category = cmbCategory.Text
+        template.Description = txtDescription.BodyHTML
+        template.EbayCondition = cmbeBayCondition.Text
+        template.EbayCategory = cmbeBayCategory.Text
+        template.EbayConditionDescription = txteBayConditionDescription.Text
+        template.EbayDescription = txteBayDescription.Text
+        template.EbayEnabled = chkeBayEnabled.Checked
+        template.EbayPrice = txteBayPrice.Text
+        template.EbayShippingPolict = cmbeBayShippingPolicy.Text
+        template.EbayStoreCategory = cmbeBayStoreCategory.Text
+        template.EbayTitle = txtTitle.Text
+        template.ExperienceLevel = cmbExperienceLevel.Text
+        template.Finish = cmbFinish.Text
+        template.FinishMaterial = txtFinishMaterial.Text
+        template.ForInstrument = txtForInstrument.Text
+        template.HeadjointMaterial = txtHeadjointMaterial.Text
+        template.Historic = chkHistoric.Checked
+        template.Instrument = txtInstrument.Text
+        template.Key = txtKey.Text
+        template.MAP = chkMAP.Checked
+        template.Model = txtModel.Text
+        template.ProductName = txtName.Text
+        template.ReverbCategory = cmbReverbCategory.Text
+        template.ReverbCondition = cmbReverbCondition.Text
+        template.ReverbEnabled = chkReverbEnabled.Checked
+        template.ReverbFinish = txtReverbFinish.Text
+        template.ReverbMake = txtReverbMake.Text
+        template.ReverbModel = txtReverbModel.Text
+        template.ReverbPrice = txtReverbPrice.Text
+        template.ReverbShippingPolicy = cmbReverbShippingPolicy.Text
+        template.ReverbTitle = txtReverbTitle.Text
+        template.SetIncludes = txtSetIncludes.Text
+        template.Type = txtType.Text
+        template.WebsiteCategory = cmbWebsiteCategories.Text
+        template.WebsiteEnabled = chkWebsiteEnabled.Checked
+        template.WebsitePrice = txtWebsitePrice.Text
+        template.LastModified = Now
+
+        Dim xser As New XmlSerializer(GetType(Template))
+
+        If System.IO.File.Exists(My.Settings.TemplateDirectory & "\" & template.TemplateName & ".xtp") Then
+            System.IO.File.Delete(My.Settings.TemplateDirectory & "\" & template.TemplateName & ".xtp")
+        End If
+        Dim writer As New System.IO.FileStream(My.Settings.TemplateDirectory & "\" & template.TemplateName & ".xtp", IO.FileMode.OpenOrCreate)
+        xser.Serialize(writer, template)
+        writer.Flush()
+        writer.Close()
+
+        Try
+            If aform2.ItemTemplates.ContainsKey(template.TemplateName) Then
+                aform2.ItemTemplates.Remove(template.TemplateName)
+                aform2.ListBox1.Items.Remove(template.TemplateName)
+            End If
+            aform2.ItemTemplates.Add(template.TemplateName, template)
+            aform2.ListBox1.Items.Add(template.TemplateName)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Me.Text = "Uploading Template"
+        Dim ftpClient As New WebClient
+
+        ftpClient.Credentials = New System.Net.NetworkCredential("ftp_user", "YOUR_FTP_PASSWORD")
+
+        ftpClient.UploadFile("ftp://www.ftp-host.example/www/templates-site/ItemTemplates/" & template.TemplateName & ".xtp", My.Settings.TemplateDirectory & "\" & template.TemplateName & ".xtp")
+        Me.Text = "Template Uploaded"
+
+        'Add template name and date to a 2-column csv file in the client TemplateName,Modificationdate and in a dictionary
+
+        If aform2.ClientTemplateDates.ContainsKey(template.TemplateName) Then
+
+            aform2.ClientTemplateDates(template.TemplateName) = Now.ToShortDateString
+
+        Else
+
+            aform2.ClientTemplateDates.Add(template.TemplateName, Now.ToShortDateString)
+
+        End If
+        'and write to csv
+
+        Dim swriter As New StreamWriter(TemplatesPath & "\" & "TemplatesList.txt")
+        For Each item As String In aform2.ClientTemplateDates.Keys
+            swriter.WriteLine(item & "," & aform2.ClientTemplateDates(item))
+        Next
+        swriter.Flush()
+        swriter.Close()
+
+        'upload the list to the server as well
+        Dim FileLoader As New WebClient
+        FileLoader.Credentials = New System.Net.NetworkCredential("ftp_user", "YOUR_FTP_PASSWORD")
+        FileLoader.UploadFile("ftp://www.ftp-host.example/www/templates-site/ItemTemplates/" & "TemplatesList.txt", TemplatesPath & "\" & "TemplatesList.txt")
+    End Sub
+
+    Private Sub InitializePrices()
+
+    End Sub
+
+    Private Sub txtSKU_Leave(sender As Object, e As EventArgs)
+
+    End Sub
+
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        DownloadAllTemplates()
+        aform2.ReloadTemplates()
+    End Sub
+End Class
