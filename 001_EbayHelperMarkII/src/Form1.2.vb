@@ -167,4 +167,15 @@ Partial Public Class Form1
         bForm.Show()
 
     End Sub
+
+    ''' <summary>
+    ''' The brand's logo is kept with the shop's pictures, under Logos. The tag holds no comma, tab
+    ''' or line break, so it fits in one field of either file format.
+    ''' </summary>
+    Function GetLogoString(Brand As String) As String
+        If Brand = "" Then
+            Return ""
+        End If
+        Return "<img src='" & urlstring & "Logos/" & Brand & ".jpg'>"
+    End Function
 End Class
