@@ -55,6 +55,7 @@ Partial Public Class Form1
         Me.txtDescription.ShowEditorModeToolbar = True
         Me.txtDescription.ShowFormattingToolbar = True
         Me.txtDescription.ShowStandardToolbar = True
+        AddHandler txtDescription.LostFocus, AddressOf txtDescription_LostFocus
     End Sub
     Private Sub TabPage1_Click(sender As Object, e As EventArgs) Handles TabPage1.Click
 

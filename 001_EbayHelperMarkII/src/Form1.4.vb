@@ -35,9 +35,9 @@ Partial Public Class Form1
 
       GC.Collect()
       Try
-         ' Uploads go to a subfolder named after the SKU. This request creates that folder under
-         ' the fixed pics path.
-         Dim FolderMaker As FtpWebRequest = WebRequest.Create("ftp://ftp.shop.example/www/pics/Pics/" & txtSKU.Text)
+         ' Uploads go to a subfolder named after the SKU. This request creates that folder where
+         ' the uploads below go.
+         Dim FolderMaker As FtpWebRequest = WebRequest.Create(ftpurlstring & txtSKU.Text)
          FolderMaker.Method = WebRequestMethods.Ftp.MakeDirectory
 
          FolderMaker.Credentials = New NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
@@ -113,7 +113,7 @@ Partial Public Class Form1
 
 
    Private Function GetMovedAddress(address As String) As String
-
+      address = address.Replace("/", "\")
 
       Dim path As String = address.Substring(0, address.LastIndexOf("\") + 1) & "MovedOriginals"
       Try

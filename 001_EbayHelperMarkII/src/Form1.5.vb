@@ -174,9 +174,9 @@ Partial Public Class Form1
         i = 1
         For Each item As String In images
             ' Backslashes must become slashes before the prefix replacement, since the prefix is
-            ' matched with forward slashes. Paths without the prefix pass through unchanged.
+            ' matched with forward slashes. The upload address becomes the public one.
             item = item.Replace("\", "/")  'Convert \ to / for ftp folder
-            item = item.Replace("ftp://ftp.shop.example/www/store", "http://www.shop.example")
+            item = item.Replace(ftpurlstring, urlstring)
             ImagesWriter.Write(txtSKU.Text) 'Col A
             ImagesWriter.Write(",,")
             ImagesWriter.Write(item)
@@ -193,7 +193,7 @@ Partial Public Class Form1
         Next
         For Each item As String In otherimages
             item = item.Replace("\", "/")  'Convert \ to / for ftp folder
-            item = item.Replace("ftp://ftp.shop.example/www/store", "http://www.shop.example")
+            item = item.Replace(ftpurlstring, urlstring)
             ImagesWriter.Write(txtSKU.Text) 'Col A
             ImagesWriter.Write(",,")
             ImagesWriter.Write(item)

@@ -32,6 +32,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If Not Initialized Then
+            InitializeFiles()
+            Initialized = True
+        End If
         WriteProperties()
         WriteSpecifics()
     End Sub
