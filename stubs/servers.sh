@@ -17,11 +17,12 @@ listening() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
 wait_for() { for _ in $(seq 50); do listening "$1" && return 0; sleep 0.1; done; echo "server on port $1 did not start" >&2; return 1; }
 
 if ! listening 21; then
+    echo "FTP server on 127.0.0.1:21, folder $root"
     nohup /usr/bin/python3 "$here/ftpserver.py" "$root" > "$root/ftp.log" 2>&1 &
     wait_for 21
 fi
 if ! listening 80; then
+    echo "web server on 127.0.0.1:80, folder $root/www/templates-site"
     nohup /usr/bin/python3 -m http.server 80 --bind 127.0.0.1 --directory "$root/www/templates-site" > "$root/web.log" 2>&1 &
     wait_for 80
 fi
-echo "FTP and web servers on 127.0.0.1, folder $root"

@@ -8,7 +8,7 @@ for project in 001_EbayHelperMarkII/src/EbayHelperMarkII.vbproj 002_EbayHelperMa
                tests/Part001/Part001.Tests.vbproj tests/Part002/Part002.Tests.vbproj; do
     dotnet build -nologo -v q -clp:"ErrorsOnly;NoSummary" "$project"
 done
-stubs/servers.sh
+stubs/servers.sh "$(mktemp -d /tmp/ebayhelperserversXXXXXX)"
 status=0
 for part in 001 002; do
     home=$(mktemp -d /tmp/ebayhelpertestXXXXXX)

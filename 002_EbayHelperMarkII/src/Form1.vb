@@ -18,6 +18,7 @@ Public Class Form1
         txtDescription.ShowEditorModeToolbar = True
         txtDescription.ShowFormattingToolbar = True
         txtDescription.ShowStandardToolbar = True
+        AddHandler txtDescription.LostFocus, AddressOf txtDescription_LostFocus
 
 
         If Not Directory.Exists(TemplatesPath) Then

@@ -35,9 +35,9 @@ Public Class Form2
         Dim reader As New System.IO.StreamReader(My.Settings.TemplateDirectory & "\TemplatesList.txt")
 
         Try
-            ' Each line is name,date. A line with no comma or a repeated name ends the loop, and
-            ' the entries added before it are kept.
-            For Each value In vb.Split(vbCrLf)
+            ' Each line is name,date, ended by CR LF or LF. A line with no comma or a repeated name
+            ' ends the loop, and the entries added before it are kept.
+            For Each value In vb.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
                 Dim detail As String() = value.Split(",")
                 ServerTemplateDates.Add(detail(0), detail(1))
             Next
@@ -123,9 +123,9 @@ Public Class Form2
     Private Sub DownloadTemplate(filename As String)
         ' The trailing separator keeps a sibling folder such as "Templates2" from passing the
         ' prefix test. A name such as "..\x" that resolves outside the folder is dropped without
-        ' downloading.
-        Dim templatefolder As String = Path.GetFullPath(My.Settings.TemplateDirectory + "\")
-        If Not Path.GetFullPath(My.Settings.TemplateDirectory + "\" + filename + ".xtp").StartsWith(templatefolder, StringComparison.OrdinalIgnoreCase) Then
+        ' downloading. Both paths are joined with the system's own separator.
+        Dim templatefolder As String = Path.GetFullPath(My.Settings.TemplateDirectory) + Path.DirectorySeparatorChar
+        If Not Path.GetFullPath(Path.Combine(My.Settings.TemplateDirectory, filename + ".xtp")).StartsWith(templatefolder, StringComparison.OrdinalIgnoreCase) Then
             Exit Sub
         End If
         ' The old file is removed before the download starts, so a failed download leaves no local

@@ -80,8 +80,7 @@ Public Class RuleTests
         Dim row = WriteRowsFor("Conn")
         Dim header = UI.NewestFileLines(Path.Combine(UI.Desktop, "SellerCloud", "Properties"))(0)
         Assert.AreEqual(Columns(header, vbTab), Columns(row, vbTab))
-        CloseAll()
-        EnterTheDesktop()
+        Quit()
         UI.Start(Form1)
         Form1.RadioButton2.Checked = True
         Form1.txtDescription.BodyHTML = "<p>Bright, even</p>"

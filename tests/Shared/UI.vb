@@ -138,4 +138,12 @@ Public MustInherit Class WindowTest
         ' second it is made in.
         Threading.Thread.Sleep(1000 - DateTime.Now.Millisecond)
     End Sub
+
+    ''' <summary>
+    ''' Closes every window, as quitting the program does, and goes on with the test.
+    ''' </summary>
+    Protected Sub Quit()
+        CloseAll()
+        EnterTheDesktop()
+    End Sub
 End Class
