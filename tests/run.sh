@@ -10,13 +10,20 @@ for project in 001_EbayHelperMarkII/src/EbayHelperMarkII.vbproj 002_EbayHelperMa
 done
 stubs/servers.sh "$(mktemp -d /tmp/ebayhelperserversXXXXXX)"
 status=0
+run=0
+failed=0
 for part in 001 002; do
     home=$(mktemp -d /tmp/ebayhelpertestXXXXXX)
     mkdir -p "$home/Desktop"
     # Like the start commands: 001 is given its folders, 002 makes its own.
     if [ $part = 001 ]; then mkdir -p "$home/Desktop/Prices" "$home/Desktop/RawItems" "$home/Desktop/Templates"; fi
     echo "Part $part:"
-    (cd "$home/Desktop" && HOME=$home MONO_IOMAP=all xvfb-run -a nunit-console -nologo -nothread -domain=None \
+    (cd "$home/Desktop" && HOME=$home MONO_IOMAP=all timeout 900 xvfb-run -a nunit-console -nologo -nothread -domain=None \
         -xml="$home/TestResult.xml" "$top/tests/Part$part/bin/Debug/net48/Part$part.Tests.dll") || status=1
+    counts=$(sed -n 's/.*<test-results [^>]*total="\([0-9]*\)" errors="\([0-9]*\)" failures="\([0-9]*\)".*/\1 \2 \3/p' "$home/TestResult.xml" 2>/dev/null || true)
+    read -r total errors failures <<< "${counts:-0 0 0}"
+    run=$((run + total))
+    failed=$((failed + errors + failures))
 done
+echo "$((run - failed)) passed, $failed failed"
 exit $status
