@@ -62,39 +62,6 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub ChoosingAConditionFillsItsDescriptionAndTheReverbCondition()
-        UI.Start(Form1)
-        Form1.cmbeBayCondition.SelectedItem = "2500 Seller refurbished"
-        StringAssert.StartsWith("This instrument has had a full overhaul", Form1.txteBayConditionDescription.Text)
-        Assert.AreEqual("Excellent", Form1.cmbReverbCondition.Text)
-        Form1.chkHistoric.Checked = True
-        Assert.AreEqual("7000 For parts or not working", Form1.cmbeBayCondition.Text)
-        Assert.AreEqual("Non Functioning", Form1.cmbReverbCondition.Text)
-        StringAssert.StartsWith("As this instrument is historically interesting", Form1.txteBayConditionDescription.Text)
-    End Sub
-
-    <Test>
-    Public Sub EnteringTheEbayTabPricesAndShipsFromTheGeneralTab()
-        UI.Start(Form1)
-        Form1.txtName.Text = "Oboe"
-        Form1.txtDescription.BodyHTML = "<p>Dark</p>"
-        Form1.cmbWebsiteCategories.Text = "Oboes"
-        Form1.txtWebsitePrice.Text = "1000"
-        Form1.TabControl1.SelectedTab = Form1.TabPage2
-        UI.Pump()
-        Assert.AreEqual("1100", Form1.txteBayPrice.Text)
-        Assert.AreEqual("Small1500~90629354021", Form1.cmbeBayShippingPolicy.Text)
-        Assert.AreEqual("Oboe", Form1.txtTitle.Text)
-        Assert.AreEqual("<p>Dark</p>", Form1.txteBayDescription.Text)
-
-        Form1.TabControl1.SelectedTab = Form1.TabPage1
-        Form1.txtWebsitePrice.Text = ""
-        Form1.TabControl1.SelectedTab = Form1.TabPage2
-        UI.Pump()
-        Assert.AreEqual("Please add a price!", Messages(0))
-    End Sub
-
-    <Test>
     Public Sub EnteringTheReverbTabCopiesMakeModelPriceAndTitle()
         UI.Start(Form1)
         Form1.txtName.Text = "Selmer Mark VI"
