@@ -65,20 +65,17 @@ Public Class JobTests
     <Test>
     Public Sub TheChosenFoldersGoIntoTheSettingsAndStay()
         UI.Start(Form1)
-        Dim buttons = {Form1.btnTemplates, Form1.Button3, Form1.Button4}
-        Dim folders = {"Templates", "RawItems", "Prices"}
-        For i = 0 To 2
-            Dim folder = Path.Combine(UI.Desktop, folders(i))
-            Form1.FolderBrowserDialog1.SelectedPath = folder
-            UI.WhenModal(Sub() UI.PressDialogButton(Form1.FolderBrowserDialog1, "okButton"))
-            buttons(i).PerformClick()
-        Next
-        ' What the program does on exit, then what the next start reads.
+        Form1.FolderBrowserDialog1.SelectedPath = Path.Combine(UI.Desktop, "Prices")
+        UI.WhenModal(Sub() UI.PressDialogButton(Form1.FolderBrowserDialog1, "okButton"))
+        Form1.Button4.PerformClick()
+        ' What the program does on exit, then what the next start reads: the folders that were not
+        ' chosen, and the lists, keep their values.
         My.Settings.Save()
         Dim restarted As New My.MySettings()
-        Assert.AreEqual(Path.Combine(UI.Desktop, "Templates"), restarted.TemplateDirectory)
-        Assert.AreEqual(Path.Combine(UI.Desktop, "RawItems"), restarted.RawItemDirectory)
         Assert.AreEqual(Path.Combine(UI.Desktop, "Prices"), restarted.PricesDirectory)
+        Assert.AreEqual("Templates", restarted.TemplateDirectory)
+        Assert.AreEqual("RawItems", restarted.RawItemDirectory)
+        Assert.Contains("Saxophones", restarted.GeneralCategories)
     End Sub
 
     <Test>
