@@ -7,6 +7,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub TabPage4_Enter(sender As Object, e As EventArgs) Handles TabPage4.Enter
+        If enteredTab Is TabPage4 Then Return
+        enteredTab = TabPage4
         ' These are exact, case-sensitive matches. Any other brand is copied as typed.
         If txtBrand.Text = "Conn" Then
             txtReverbMake.Text = "C.G. Conn"
@@ -102,6 +104,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TabPage5_Enter(sender As Object, e As EventArgs) Handles TabPage5.Enter
+        If enteredTab Is TabPage5 Then Return
+        enteredTab = TabPage5
         ' The template name resets to the SKU on every entry to this tab.
         txtTemplateName.Text = txtSKU.Text
     End Sub

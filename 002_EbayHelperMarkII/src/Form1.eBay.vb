@@ -1,5 +1,13 @@
 Partial Public Class Form1
 
+    ' Mono raises a tab's Enter again at each move of focus inside it: the tab whose Enter handler
+    ' last ran, so that each handler runs once for each entry into its tab.
+    Private enteredTab As TabPage
+
+    Private Sub TabControl1_Selected(sender As Object, e As TabControlEventArgs) Handles TabControl1.Selected
+        enteredTab = Nothing
+    End Sub
+
     Private Sub cmbeBayCondition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbeBayCondition.SelectedIndexChanged
         Select Case cmbeBayCondition.Text.Substring(5)
 
@@ -29,6 +37,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TabPage2_Enter(sender As Object, e As EventArgs) Handles TabPage2.Enter
+        If enteredTab Is TabPage2 Then Return
+        enteredTab = TabPage2
 
         'Set Ebay Description
         txteBayDescription.Text = txtDescription.BodyHTML

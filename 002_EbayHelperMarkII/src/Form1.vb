@@ -391,6 +391,8 @@ Public Class Form1
 
 
     Private Sub TabPage4_Enter(sender As Object, e As EventArgs) Handles TabPage4.Enter
+        If enteredTab Is TabPage4 Then Return
+        enteredTab = TabPage4
         Dim rbrand As String
         If txtBrand.Text = "Conn" Then
             rbrand = "C.G. Conn"

@@ -109,9 +109,12 @@ Public Class JobTests
     Public Sub SavingATemplateWritesItAndListsIt()
         FillSaxophone("TPL1")
         Assert.AreEqual("TPL1", Form1.txtTemplateName.Text)
+        Form1.txtTemplateName.Focus()
+        Form1.txtTemplateName.Text = "My own name"
+        Form1.btnSaveTemplate.Focus()
         Form1.btnSaveTemplate.PerformClick()
-        Assert.IsTrue(File.Exists(Path.Combine(UI.Desktop, "Templates", "TPL1.xtp")))
-        Assert.Contains("TPL1", Form1.aform2.ListBox1.Items)
+        Assert.IsTrue(File.Exists(Path.Combine(UI.Desktop, "Templates", "My own name.xtp")))
+        Assert.Contains("My own name", Form1.aform2.ListBox1.Items)
     End Sub
 
     <Test>

@@ -19,6 +19,12 @@ Public Class EbayTabTests
         Assert.AreEqual("Gigantic5000~90629619021", Form1.cmbeBayShippingPolicy.Text)
         Assert.AreEqual("Tuba", Form1.txtTitle.Text)
         Assert.AreEqual("<p>Big</p>", Form1.txteBayDescription.Text)
+        ' An edit on the tab stays when the user moves on to another box of it.
+        Form1.txteBayPrice.Focus()
+        Form1.txteBayPrice.Text = "3250"
+        Form1.txtTitle.Focus()
+        UI.Pump()
+        Assert.AreEqual("3250", Form1.txteBayPrice.Text)
 
         Form1.TabControl1.SelectedTab = Form1.TabPage1
         Form1.cmbWebsiteCategories.Text = "Oboes"
