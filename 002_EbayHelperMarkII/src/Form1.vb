@@ -56,6 +56,7 @@ Public Class Form1
                 form4.ProgressBar1.Value = 0
             End If
         End While
+        sreader.Close()
 
         form4.Close()
     End Sub

@@ -135,6 +135,7 @@ Public Class Form2
         End If
         Dim downloader As WebClient = New WebClient()
         downloader.DownloadFile("Http://templates.example/ItemTemplates/" + filename + ".xtp", My.Settings.TemplateDirectory + "\" + filename + ".xtp")
+        ClientTemplateDates(filename) = ServerTemplateDates(filename)
 
     End Sub
 

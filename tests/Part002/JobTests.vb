@@ -81,6 +81,9 @@ Public Class JobTests
     <Test>
     Public Sub SavingATemplateUploadsItForEveryDesktop()
         Dim name = "Saved " & DateTime.Now.ToString("HHmmss")
+        ' A template that another desktop added, which this one downloads at its start.
+        Server.PutTemplate("ItemTemplates/Other Desk.xtp", New Template With {.TemplateName = "Other Desk"})
+        Server.PutList("Other Desk," & Server.Dated(2025))
         UI.Start(Form1)
         Form1.txtName.Text = "Saved Bassoon"
         Form1.TabControl1.SelectedTab = Form1.TabPage5
@@ -91,6 +94,7 @@ Public Class JobTests
         Assert.AreEqual("Template Uploaded", Form1.Text)
         StringAssert.Contains("<ProductName>Saved Bassoon</ProductName>", Server.GetFile("ItemTemplates/" & name & ".xtp"))
         StringAssert.Contains(name & "," & Now.ToShortDateString, Server.GetFile("ItemTemplates/TemplatesList.txt"))
+        StringAssert.Contains("Other Desk," & Server.Dated(2025), Server.GetFile("ItemTemplates/TemplatesList.txt"))
 
         ' Another desktop, which has no templates yet.
         Quit()
@@ -111,5 +115,11 @@ Public Class JobTests
         Form1.aform2.ListBox1.SelectedItem = "Again Horn"
         UI.Raise(Form1.aform2.ListBox1, "OnDoubleClick")
         Assert.AreEqual("New", Form1.txtName.Text)
+        ' Again in the same session, then a save, which writes and uploads the list.
+        Form1.Button1.PerformClick()
+        Form1.TabControl1.SelectedTab = Form1.TabPage5
+        Form1.txtTemplateName.Text = "Again Saved"
+        Form1.btnSaveTemplate.PerformClick()
+        StringAssert.Contains("Again Saved,", Server.GetFile("ItemTemplates/TemplatesList.txt"))
     End Sub
 End Class
