@@ -38,6 +38,8 @@ Partial Public Class Form1
             InitializeFiles()
             Initialized = True
         End If
+        dostuff()
+        LogoString = GetLogoString(txtBrand.Text)
         WriteProperties()
         WriteSpecifics()
     End Sub

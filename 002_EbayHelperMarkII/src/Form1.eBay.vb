@@ -77,7 +77,7 @@ Partial Public Class Form1
                     cmbeBayShippingPolicy.Text = "Small10000~90629407021"
                 End If
 
-            Case "Alto Clarinets/Basset Horns", "Alto Saxophones", "Bb Trumpets", "C Trumpets", "Cornets", "Flugelhorns", "Harmony Flutes", "Harmony Trumpets", "Soprano Saxophones"
+            Case "Alto Clarinets / Basset Horns", "Alto Saxophones", "Bb Trumpets", "C Trumpets", "Cornets", "Flugelhorns", "Harmony Flutes", "Harmony Trumpets", "Soprano Saxophones"
 
                 If webprice < 1500 Then
                     cmbeBayShippingPolicy.Text = "Medium1500~90629414021"
@@ -102,7 +102,7 @@ Partial Public Class Form1
                 End If
 
 
-            Case "Baritone Saxophones", "Contra Alto/Bass Clarinets", "Sarrusophones"
+            Case "Baritone Saxophones", "Contra Alto / Bass Clarinets", "Sarrusophones"
                 If webprice < 1500 Then
                     cmbeBayShippingPolicy.Text = "Huge1500~90629565021"
                 ElseIf webprice < 3000 Then

@@ -175,7 +175,9 @@ Public Class JobTests
         Dim properties = UI.NewestFileLines(Path.Combine(UI.Desktop, "SellerCloud", "Properties"))
         Dim row = properties.Last().Split(vbTab)
         Assert.AreEqual("FILES1", row(0))
+        Assert.AreEqual(properties(0).Split(vbTab).Length, row.Length)
         StringAssert.Contains("5c89d4ef-7652-4f89-b766-bb257e746099", properties.Last())
+        StringAssert.Contains("Logos/Conn.jpg", properties.Last())
         Dim specifics = UI.NewestFileLines(Path.Combine(UI.Desktop, "SellerCloud", "Specifics"))
         Assert.AreEqual("FILES1,MPN,6M,,", specifics(specifics.Length - 11))
     End Sub

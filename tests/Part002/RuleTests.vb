@@ -16,6 +16,7 @@ Public Class RuleTests
                      ({"Oboes", "1500", "Small3000~90629378021"}),
                      ({"Alto Saxophones", "4999", "Medium5000~90629430021"}),
                      ({"Tenor Saxophones", "5000", "Large10000~90629502021"}),
+                     ({"Alto Clarinets / Basset Horns", "1200", "Medium1500~90629414021"}),
                      ({"Baritone Saxophones", "2999", "Huge3000~90629571021"}),
                      ({"Sousaphones", "100", "Gigantic1500~90629599021"}),
                      ({"Drums", "100", "Gigantic1500~90629599021"})} ' no case for drums: the policy stays
