@@ -85,9 +85,12 @@ Public Class JobTests
         Server.PutTemplate("ItemTemplates/Other Desk.xtp", New Template With {.TemplateName = "Other Desk"})
         Server.PutList("Other Desk," & Server.Dated(2025))
         UI.Start(Form1)
-        Form1.txtName.Text = "Saved Bassoon"
         Form1.TabControl1.SelectedTab = Form1.TabPage5
         Form1.txtTemplateName.Text = name
+        ' Saved, then saved again under its name, shorter.
+        Form1.txtName.Text = "Saved Bassoon, first version"
+        Form1.btnSaveTemplate.PerformClick()
+        Form1.txtName.Text = "Saved Bassoon"
         Form1.btnSaveTemplate.PerformClick()
         Assert.IsTrue(File.Exists(Path.Combine(Templates, name & ".xtp")))
         Assert.Contains(name, Form1.aform2.ListBox1.Items)
