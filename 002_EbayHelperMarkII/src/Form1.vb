@@ -501,9 +501,6 @@ Public Class Form1
 
         Dim xser As New XmlSerializer(GetType(Template))
 
-        If System.IO.File.Exists(My.Settings.TemplateDirectory & "\" & template.TemplateName & ".xtp") Then
-            System.IO.File.Delete(My.Settings.TemplateDirectory & "\" & template.TemplateName & ".xtp")
-        End If
         Dim writer As New System.IO.FileStream(My.Settings.TemplateDirectory & "\" & template.TemplateName & ".xtp", IO.FileMode.Create)
         xser.Serialize(writer, template)
         writer.Flush()
