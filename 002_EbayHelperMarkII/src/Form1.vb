@@ -40,25 +40,39 @@ Public Class Form1
     Private Sub DownloadAllTemplates()
 
         Dim FileDownloader1 As New WebClient
-        FileDownloader1.DownloadFile("Http://www.templates-host.example/ItemTemplates/TemplatesList.txt", TemplatesPath & "\TemplatesList.txt")
-        Dim sreader As New StreamReader(My.Settings.TemplateDirectory & "\TemplatesList.txt")
-        Dim form4 As New Form4
-        form4.Show()
-        While Not sreader.EndOfStream
-            Dim results() As String = sreader.ReadLine.Split(",")
-            FileDownloader1.Credentials = New NetworkCredential("ftp_user", "YOUR_FTP_PASSWORD")
-            Dim localFile As String = ResolveInFolder(TemplatesPath, results(0) & ".xtp")
-            If localFile IsNot Nothing Then
-                FileDownloader1.DownloadFile("Http://www.templates-host.example/ItemTemplates/" & results(0) & ".xtp", localFile)
-            End If
-            form4.ProgressBar1.Value += 1
-            If form4.ProgressBar1.Value = 100 Then
-                form4.ProgressBar1.Value = 0
-            End If
-        End While
-        sreader.Close()
+        ' The list and each template are fetched whole before their file is written, so a failed
+        ' download keeps the desktop's copy. Without the server's list, as when the server cannot
+        ' be reached, nothing is downloaded, and an empty list is made where there is none.
+        Dim list As Byte()
+        Try
+            list = FileDownloader1.DownloadData("Http://www.templates-host.example/ItemTemplates/TemplatesList.txt")
+        Catch ex As WebException
+            File.AppendAllText(TemplatesPath & "\TemplatesList.txt", "")
+            Exit Sub
+        End Try
+        File.WriteAllBytes(TemplatesPath & "\TemplatesList.txt", list)
+        Using sreader As New StreamReader(My.Settings.TemplateDirectory & "\TemplatesList.txt")
+            Dim form4 As New Form4
+            form4.Show()
+            While Not sreader.EndOfStream
+                Dim results() As String = sreader.ReadLine.Split(",")
+                FileDownloader1.Credentials = New NetworkCredential("ftp_user", "YOUR_FTP_PASSWORD")
+                Dim localFile As String = ResolveInFolder(TemplatesPath, results(0) & ".xtp")
+                If localFile IsNot Nothing Then
+                    ' A template missing from the server is skipped, and the rest still download.
+                    Try
+                        File.WriteAllBytes(localFile, FileDownloader1.DownloadData("Http://www.templates-host.example/ItemTemplates/" & results(0) & ".xtp"))
+                    Catch ex As WebException
+                    End Try
+                End If
+                form4.ProgressBar1.Value += 1
+                If form4.ProgressBar1.Value = 100 Then
+                    form4.ProgressBar1.Value = 0
+                End If
+            End While
 
-        form4.Close()
+            form4.Close()
+        End Using
     End Sub
 
     Private Shared Function ResolveInFolder(baseFolder As String, fileName As String) As String
@@ -190,7 +204,7 @@ Public Class Form1
 
                 cmbWebsiteCategories.Text = "Euphoniums"
                 cmbeBayCategory.Text = "Baritones~179014"
-                cmbeBayStoreCategory.Text = "Euphonia~13737977"
+                cmbeBayStoreCategory.Text = "Euphonia~13737979"
                 cmbReverbCategory.Text = "Band And Orchestra - Baritone"
                 cmbReverbShippingPolicy.Text = "2851~Euphoniums"
 
@@ -222,8 +236,8 @@ Public Class Form1
 
                 cmbWebsiteCategories.Text = "Violins"
                 cmbeBayCategory.Text = ""
-                cmbeBayStoreCategory.Text = "Cellos"
-                cmbReverbCategory.Text = "Other Items~4578835017"
+                cmbeBayStoreCategory.Text = "Other Items~4578835017"
+                cmbReverbCategory.Text = ""
                 cmbReverbShippingPolicy.Text = ""
             Case "Clarinets/Basset horns"
 

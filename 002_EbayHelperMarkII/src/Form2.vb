@@ -30,11 +30,13 @@ Public Class Form2
         ItemTemplates = New SortedList(Of String, Template)
 
         Dim downloader As New WebClient()
-        ' A network failure here is not caught, so the rest of Load does not run.
-        Dim vb As String = downloader.DownloadString("http://templates.example/ItemTemplates/TemplatesList.txt")
+        Dim vb As String = ""
         Dim reader As New System.IO.StreamReader(My.Settings.TemplateDirectory & "\TemplatesList.txt")
 
         Try
+            ' A server that cannot be reached leaves its list empty, so nothing is downloaded and
+            ' the templates on the desktop are still listed.
+            vb = downloader.DownloadString("http://templates.example/ItemTemplates/TemplatesList.txt")
             ' Each line is name,date, ended by CR LF or LF. A line with no comma or a repeated name
             ' ends the loop, and the entries added before it are kept.
             For Each value In vb.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
@@ -45,12 +47,15 @@ Public Class Form2
 
         End Try
         ' The local file must exist, and every line must be name,date with unique names, because
-        ' no Try surrounds this loop.
-        While reader.EndOfStream = False
-            Dim detail As String() = reader.ReadLine.Split(",")
-            ClientTemplateDates.Add(detail(0), detail(1))
-        End While
-        reader.Close()
+        ' no Catch surrounds this loop. The file is closed either way.
+        Try
+            While reader.EndOfStream = False
+                Dim detail As String() = reader.ReadLine.Split(",")
+                ClientTemplateDates.Add(detail(0), detail(1))
+            End While
+        Finally
+            reader.Close()
+        End Try
         reader = Nothing
         GC.Collect()
 
@@ -75,10 +80,8 @@ Public Class Form2
 
         Dim Serializer As New XmlSerializer(GetType(Template))
         For Each templatefile In Directory.GetFiles(TemplatesPath)
-            ' filedetail(1) is the text after the first dot anywhere in the full path, and it is
-            ' compared case-sensitively.
-            Dim filedetail As String() = templatefile.Split(".")
-            If filedetail(1) = "xtp" Then
+            ' The file's own extension is compared case-sensitively.
+            If Path.GetExtension(templatefile) = ".xtp" Then
                 ' A file that fails to load or repeats a name is reported and skipped, and the
                 ' remaining files still load.
                 Try
@@ -105,8 +108,7 @@ Public Class Form2
         ListBox1.Items.Clear()
         Dim Serializer As New XmlSerializer(GetType(Template))
         For Each templatefile In Directory.GetFiles(TemplatesPath)
-            Dim filedetail As String() = templatefile.Split(".")
-            If filedetail(1) = "xtp" Then
+            If Path.GetExtension(templatefile) = ".xtp" Then
                 Try
                     Using readfile As New FileStream(templatefile, FileMode.Open)
                         Dim loadedtemplate As Template = Serializer.Deserialize(readfile)
@@ -128,13 +130,19 @@ Public Class Form2
         If Not Path.GetFullPath(Path.Combine(My.Settings.TemplateDirectory, filename + ".xtp")).StartsWith(templatefolder, StringComparison.OrdinalIgnoreCase) Then
             Exit Sub
         End If
-        ' The old file is removed before the download starts, so a failed download leaves no local
-        ' copy.
+        ' The template is fetched whole before the old file is removed, so a failed download keeps
+        ' the local copy and its date, and the next load tries again.
+        Dim downloader As WebClient = New WebClient()
+        Dim downloaded As Byte()
+        Try
+            downloaded = downloader.DownloadData("Http://templates.example/ItemTemplates/" + filename + ".xtp")
+        Catch ex As WebException
+            Exit Sub
+        End Try
         If System.IO.File.Exists(My.Settings.TemplateDirectory + "\" + filename + ".xtp") Then
             System.IO.File.Delete(My.Settings.TemplateDirectory + "\" + filename + ".xtp")
         End If
-        Dim downloader As WebClient = New WebClient()
-        downloader.DownloadFile("Http://templates.example/ItemTemplates/" + filename + ".xtp", My.Settings.TemplateDirectory + "\" + filename + ".xtp")
+        File.WriteAllBytes(My.Settings.TemplateDirectory + "\" + filename + ".xtp", downloaded)
         ClientTemplateDates(filename) = ServerTemplateDates(filename)
 
     End Sub

@@ -18,6 +18,18 @@ Public Class JobTests
         Assert.IsTrue(File.Exists(Path.Combine(Templates, "First Flute.xtp")))
         Assert.IsTrue(File.Exists(Path.Combine(Templates, "First Oboe.xtp")))
         CollectionAssert.IsSubsetOf({"First Flute", "First Oboe"}, Form1.aform2.ListBox1.Items)
+
+        ' A first start while the server cannot be reached starts with no templates; the next
+        ' start downloads them.
+        Quit()
+        Directory.Delete(Templates, True)
+        Server.Remove("ItemTemplates/TemplatesList.txt")
+        UI.Start(Form1)
+        Assert.AreEqual(0, Form1.aform2.ListBox1.Items.Count)
+        Quit()
+        Server.PutList("First Flute," & Server.Dated(2024))
+        UI.Start(Form1)
+        Assert.Contains("First Flute", Form1.aform2.ListBox1.Items)
     End Sub
 
     <Test>
@@ -26,12 +38,21 @@ Public Class JobTests
         Quit()
         Server.PutTemplate("ItemTemplates/Later Tuba.xtp", New Template With {.TemplateName = "Later Tuba"})
         Server.PutList("Later Tuba," & Server.Dated(2025))
+        ' A file in the folder that is not a template.
+        File.WriteAllText(Path.Combine(Templates, "README"), "notes")
         UI.Start(Form1)
         Dim browser = Form1.aform2
         Assert.IsTrue(browser.Visible)
         Assert.AreEqual(Form1.Location.X + Form1.Width, browser.Location.X)
         Assert.IsTrue(File.Exists(Path.Combine(Templates, "Later Tuba.xtp")))
         Assert.Contains("Later Tuba", browser.ListBox1.Items)
+
+        ' A start while the server cannot be reached lists the templates on the desktop.
+        Quit()
+        Server.Remove("ItemTemplates/TemplatesList.txt")
+        UI.Start(Form1)
+        Assert.Contains("Later Tuba", Form1.aform2.ListBox1.Items)
+        Server.PutList("Later Tuba," & Server.Dated(2025))
     End Sub
 
     <Test>
@@ -59,6 +80,8 @@ Public Class JobTests
         Assert.AreEqual("Flutes~13737976", Form1.cmbeBayStoreCategory.Text)
         StringAssert.AreEqualIgnoringCase("Band And Orchestra - Flutes", Form1.cmbReverbCategory.Text)
         Assert.AreEqual("2845~Flutes", Form1.cmbReverbShippingPolicy.Text)
+        Form1.cmbCategory.SelectedItem = "Alto/Tenor/Baritone Horns"
+        Assert.AreEqual("Euphonia~13737979", Form1.cmbeBayStoreCategory.Text)
     End Sub
 
     <Test>
@@ -118,8 +141,12 @@ Public Class JobTests
         Form1.aform2.ListBox1.SelectedItem = "Again Horn"
         UI.Raise(Form1.aform2.ListBox1, "OnDoubleClick")
         Assert.AreEqual("New", Form1.txtName.Text)
-        ' Again in the same session, then a save, which writes and uploads the list.
+        ' Again in the same session, with a listed template missing from the server, then a
+        ' save, which writes and uploads the list.
+        Server.PutTemplate("ItemTemplates/Again Horn.xtp", New Template With {.TemplateName = "Again Horn", .ProductName = "Newer"})
+        Server.PutList("Again Gone," & Server.Dated(2025), "Again Horn," & Server.Dated(2025))
         Form1.Button1.PerformClick()
+        StringAssert.Contains("<ProductName>Newer</ProductName>", File.ReadAllText(Path.Combine(Templates, "Again Horn.xtp")))
         Form1.TabControl1.SelectedTab = Form1.TabPage5
         Form1.txtTemplateName.Text = "Again Saved"
         Form1.btnSaveTemplate.PerformClick()

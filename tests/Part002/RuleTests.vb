@@ -62,17 +62,20 @@ Public Class RuleTests
         PutLocal("Date Later", "local", Server.Dated(2024))
         PutLocal("Date Earlier", "local", Server.Dated(2024))
         PutLocal("Date Same", "local", Server.Dated(2024))
+        PutLocal("Date Gone", "local", Server.Dated(2024))
         For Each name In {"Date Missing", "Date Later", "Date Earlier", "Date Same"}
             Server.PutTemplate("ItemTemplates/" & name & ".xtp", New Template With {.TemplateName = name, .ProductName = "server"})
         Next
         Server.PutList("Date Missing," & Server.Dated(2020), "Date Later," & Server.Dated(2025),
-                       "Date Earlier," & Server.Dated(2023), "Date Same," & Server.Dated(2024))
+                       "Date Earlier," & Server.Dated(2023), "Date Same," & Server.Dated(2024), "Date Gone," & Server.Dated(2025))
         UI.Start(Form1)
         Dim products = Form1.aform2.ItemTemplates
         Assert.AreEqual("server", products("Date Missing").ProductName)
         Assert.AreEqual("server", products("Date Later").ProductName)
         Assert.AreEqual("local", products("Date Earlier").ProductName)
         Assert.AreEqual("local", products("Date Same").ProductName)
+        ' Listed with a later date, but missing from the server: the desktop's copy stays.
+        Assert.AreEqual("local", products("Date Gone").ProductName)
     End Sub
 
     <Test>

@@ -28,6 +28,13 @@ Public Module Server
         Client().UploadData(Folder & "ItemTemplates/TemplatesList.txt", System.Text.Encoding.ASCII.GetBytes(String.Join(vbLf, lines) & vbLf))
     End Sub
 
+    Public Sub Remove(path As String)
+        Dim request As FtpWebRequest = WebRequest.Create(Folder & path)
+        request.Method = WebRequestMethods.Ftp.DeleteFile
+        request.Credentials = Client().Credentials
+        request.GetResponse().Close()
+    End Sub
+
     Public Function GetFile(path As String) As String
         Return New WebClient().DownloadString("http://www.templates-host.example/" & path)
     End Function
