@@ -5,7 +5,11 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Dim uploads As New Queue(Of UploadyThing)
+    ''' <summary>
+    ''' Filled on the window's thread and emptied by BackgroundWorker1, so it is a queue that both
+    ''' threads may use at once.
+    ''' </summary>
+    Dim uploads As New System.Collections.Concurrent.ConcurrentQueue(Of UploadyThing)
     ''' <summary>
     ''' Both picture locations end with "/", so a photo's file name can be appended directly.
     ''' </summary>
@@ -151,6 +155,9 @@ Partial Public Class Form1
         For Each File As String In OpenFileDialog1.FileNames
             Dim MagicPicture As New Bitmap(File)
             Dim MagicPicture2 As Bitmap = MagicPicture.Clone
+            ' The copy is kept, and the picture read from the file is released, so the file can
+            ' be moved later.
+            MagicPicture.Dispose()
 
             I += 1
             bForm.ImageList1.Images.Add(File, MagicPicture2)

@@ -53,7 +53,7 @@ Partial Public Class Form1
 
             Case "Alto/Tenor/Baritone Horns"
                 cmbeBayCategory.Text = "Baritones~179014"
-                cmbeBayStoreCategory.Text = "Euphonia~13737977"
+                cmbeBayStoreCategory.Text = "Euphonia~13737979"
                 cmbReverbCategory.Text = "Band and Orchestra - Baritone"
                 ReverbCategoryUUID = "aefe60d2-6b9e-461c-9952-85d084f4b919"
                 cmbReverbShippingPolicy.Text = "2851~Euphoniums"
@@ -83,8 +83,8 @@ Partial Public Class Form1
                 cmbReverbCategory.Text = ""
             Case "Cellos"
                 cmbeBayCategory.Text = ""
-                cmbeBayStoreCategory.Text = "Cellos"
-                cmbReverbCategory.Text = "Other Items~4578835017"
+                cmbeBayStoreCategory.Text = "Other Items~4578835017"
+                cmbReverbCategory.Text = ""
                 cmbReverbShippingPolicy.Text = ""
             Case "Clarinets/Basset horns"
                 cmbeBayCategory.Text = "Clarinets~47096"
@@ -94,9 +94,8 @@ Partial Public Class Form1
                 cmbReverbShippingPolicy.Text = "2846~Clarinets"
                 WeightsAndMeasures = "0" & separator & "0" & separator & "0" & separator & "7" & separator & "0" & separator & "18" & separator & "12" & separator & "8" & separator & "7" & separator & "0"
             Case "Euphoniums/Baritones/Tenor Horns"
-                ' This case uses the same Reverb category, UUID, shipping policy and weights as
-                ' Alto/Tenor/Baritone Horns, but a different eBay category id and store category
-                ' id.
+                ' This case uses the same store category, Reverb category, UUID, shipping policy and
+                ' weights as Alto/Tenor/Baritone Horns, but a different eBay category id.
                 cmbeBayCategory.Text = "Baritones~159943"
                 cmbeBayStoreCategory.Text = "Euphonia~13737979"
                 cmbReverbCategory.Text = "Band and Orchestra - Baritone"

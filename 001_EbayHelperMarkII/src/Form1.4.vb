@@ -67,8 +67,14 @@ Partial Public Class Form1
          newsetofaddresses.Add(uploadand.FTPAddress)
          Dim newloc = GetMovedAddress(uploadand.LocalAddress)
          ' The file is moved before it is queued, so the worker uploads from the MovedOriginals
-         ' copy. If a file of that name already exists there, File.Move throws and the loop stops,
-         ' leaving earlier photos moved and queued.
+         ' copy. A name that an earlier photo already holds there gets a number, as in
+         ' front(1).jpg, so that photo is kept.
+         Dim taken = 0
+         Dim firstloc = newloc
+         While File.Exists(newloc)
+            taken += 1
+            newloc = Path.ChangeExtension(firstloc, Nothing) & "(" & taken & ")" & Path.GetExtension(firstloc)
+         End While
          File.Move(uploadand.LocalAddress, newloc)
          uploadand.LocalAddress = newloc
          uploads.Enqueue(uploadand)
@@ -100,7 +106,8 @@ Partial Public Class Form1
       WriteSpecifics()
 
       ' If the worker is already busy, it is not restarted. Its loop checks the shared queue on
-      ' every pass, so new items are picked up as long as that loop has not ended.
+      ' every pass, and what its loop leaves in the queue as it ends is uploaded by the run that
+      ' BackgroundWorker1_RunWorkerCompleted starts.
       If BackgroundWorker1.IsBusy <> True Then
          BackgroundWorker1.RunWorkerAsync()
       End If
@@ -138,15 +145,16 @@ Partial Public Class Form1
          Try
 
 
-            ' A new WebClient is created for each file, so one failed transfer leaves nothing
-            ' behind for the next.
-            Dim Webby = New WebClient
-            Webby.Credentials = New NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
-            upload = uploads.Dequeue()
-            ' ReportProgress needs WorkerReportsProgress set to True on this worker.
-            BackgroundWorker1.ReportProgress(0, "Uploading" & upload.LocalAddress)
-            Webby.UploadFile(upload.FTPAddress, upload.LocalAddress)
-            BackgroundWorker1.ReportProgress(0, upload.LocalAddress & " upload complete.")
+            ' A new WebClient is created for each file and released after it, so one failed
+            ' transfer leaves nothing behind for the next.
+            Using Webby = New WebClient
+               Webby.Credentials = New NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+               uploads.TryDequeue(upload)
+               ' ReportProgress needs WorkerReportsProgress set to True on this worker.
+               BackgroundWorker1.ReportProgress(0, "Uploading" & upload.LocalAddress)
+               Webby.UploadFile(upload.FTPAddress, upload.LocalAddress)
+               BackgroundWorker1.ReportProgress(0, upload.LocalAddress & " upload complete.")
+            End Using
 
 
          Catch ex As Exception
@@ -155,6 +163,14 @@ Partial Public Class Form1
 
 
       End While
+   End Sub
+
+   Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+      ' Photos queued after the loop last found the queue empty, while the worker still counted as
+      ' busy, are uploaded by a new run.
+      If uploads.Count > 0 Then
+         BackgroundWorker1.RunWorkerAsync()
+      End If
    End Sub
 
 
@@ -273,7 +289,7 @@ Partial Public Class Form1
             End If
          Case "Drums"
             If val = False Then
-               CreateWebsiteCategories = CreateWebsiteCategories & "," & "261183001959"
+               CreateWebsiteCategories = "261183001959"
             End If
          Case "Eb Clarinets"
             CreateWebsiteCategories = "260469522535"
@@ -307,7 +323,7 @@ Partial Public Class Form1
             End If
          Case "Marching Brass"
             If val = False Then
-               CreateWebsiteCategories = CreateWebsiteCategories & "," & "261183001959"
+               CreateWebsiteCategories = "261183001959"
             End If
          Case "Oboes"
             CreateWebsiteCategories = "135054147"

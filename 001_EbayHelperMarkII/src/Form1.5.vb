@@ -9,14 +9,22 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub WriteProperties()
         Dim Description As String = txtDescription.BodyHTML
-        ' Tabs and CR/LF are removed so the HTML stays in one field of a one-line row.
+        ' Tabs, CR and LF are removed so the HTML stays in one field of a one-line row.
         Description = Description.Replace(Chr(9), "")
         Description = Description.Replace(vbCrLf, "")
         Description = Description.Replace(Chr(13), "")
+        Description = Description.Replace(Chr(10), "")
         Dim eBayDescription As String = txteBayDescription.Text
         eBayDescription = eBayDescription.Replace(Chr(9), "")
         eBayDescription = eBayDescription.Replace(vbCrLf, "")
         eBayDescription = eBayDescription.Replace(Chr(13), "")
+        eBayDescription = eBayDescription.Replace(Chr(10), "")
+        ' Unless RadioButton1 is checked, each description opens a quoted field, so its commas stay
+        ' in one column; its own quotes are doubled. The quote that closes it follows the logo.
+        If RadioButton1.Checked = False Then
+            Description = Chr(34) & Description.Replace(Chr(34), Chr(34) & Chr(34))
+            eBayDescription = Chr(34) & eBayDescription.Replace(Chr(34), Chr(34) & Chr(34))
+        End If
 
         PropertiesWriter.Write(txtSKU.Text) 'Col A
         PropertiesWriter.Write(separator)
@@ -32,6 +40,9 @@ Partial Public Class Form1
                                   "<P>As this instrument is historically interesting we have chosen to not do restoration work on it and leave that to the eventual owner. Instrument will likely need pad and keywork to be playable.<P>")
         End If
         PropertiesWriter.Write(LogoString) 'Col E
+        If RadioButton1.Checked = False Then
+            PropertiesWriter.Write(Chr(34))
+        End If
         PropertiesWriter.Write(separator)
         PropertiesWriter.Write("") 'Col F
         PropertiesWriter.Write(separator)
@@ -84,15 +95,18 @@ Partial Public Class Form1
         PropertiesWriter.Write(txteBayPrice.Text)
         PropertiesWriter.Write(separator)
         ' CInt rounds to a whole number, then 85% is taken, e.g. "200" gives 170 and "199" gives
-        ' 169.15. Empty or non-numeric text throws here, and the columns already written stay in
-        ' the writer's buffer.
-        PropertiesWriter.Write((CInt(txteBayPrice.Text) * 0.85).ToString)
+        ' 169.15. An empty price, as for an item not listed on eBay, leaves the column empty.
+        ' Non-numeric text throws here, and the columns already written stay in the writer's buffer.
+        PropertiesWriter.Write(If(txteBayPrice.Text = "", "", (CInt(txteBayPrice.Text) * 0.85).ToString))
         PropertiesWriter.Write(separator)
         PropertiesWriter.Write("standard" & separator)
         PropertiesWriter.Write(txtTitle.Text)
         PropertiesWriter.Write(separator)
         PropertiesWriter.Write(eBayDescription)
         PropertiesWriter.Write(LogoString)
+        If RadioButton1.Checked = False Then
+            PropertiesWriter.Write(Chr(34))
+        End If
         PropertiesWriter.Write(separator)
         ' Keeps the text after the first "~", e.g. "Flutes~123" gives "123". With no "~", IndexOf
         ' returns -1, so the whole text is kept.
@@ -100,8 +114,9 @@ Partial Public Class Form1
         PropertiesWriter.Write(separator)
         PropertiesWriter.Write(cmbeBayStoreCategory.Text.Substring(cmbeBayStoreCategory.Text.IndexOf("~") + 1))
         PropertiesWriter.Write(separator)
-        ' Text shorter than four characters throws ArgumentOutOfRangeException.
-        PropertiesWriter.Write(cmbeBayCondition.Text.Substring(0, 4)) 'Col AO
+        ' The condition's numeric code, its first four characters. Shorter text, such as none for an
+        ' item that is not listed on eBay, is written whole.
+        PropertiesWriter.Write(Strings.Left(cmbeBayCondition.Text, 4)) 'Col AO
         PropertiesWriter.Write(separator)
         If RadioButton1.Checked = False Then
             PropertiesWriter.Write(Chr(34))
@@ -150,11 +165,14 @@ Partial Public Class Form1
         PropertiesWriter.Write(separator)
         PropertiesWriter.Write("True") 'Col O Taxable
         PropertiesWriter.Write(separator)
-        ' Keeps the text before the first "~". With no "~", Substring(0, -1) throws.
-        PropertiesWriter.Write(cmbReverbShippingPolicy.Text.Substring(0, cmbReverbShippingPolicy.Text.IndexOf("~")) & separator) 'AC - Shipping code
+        ' Keeps the text before the first "~". With no "~", as for a category with no policy, the
+        ' whole text is kept.
+        PropertiesWriter.Write(cmbReverbShippingPolicy.Text.Split("~"c)(0) & separator) 'AC - Shipping code
         PropertiesWriter.Write(txtReverbFinish.Text) 'AD Finish or Color
         PropertiesWriter.Write(separator)
-        PropertiesWriter.Write(WeightsAndMeasures) 'AD
+        ' Before any category has set them, as for a first item of a category with none of its
+        ' own, the ten weights and measures are written as empty fields.
+        PropertiesWriter.Write(If(WeightsAndMeasures, New String(separator, 9))) 'AD
         PropertiesWriter.Write(separator) 'AE Local Pickup Available
         PropertiesWriter.Write("FALSE") 'AF Does not Ship
         PropertiesWriter.Write(separator) 'AG Local Pickup Only
@@ -211,13 +229,13 @@ Partial Public Class Form1
         Dim brand As String
 
         ' Maps to the brand names used in this file, so "C.G. Conn" becomes "Conn" and both Selmer
-        ' spellings become "Other, Selmer Paris".
+        ' spellings become "Other, Selmer Paris", quoted because of its comma.
         If txtBrand.Text = "C.G. Conn" Then
             brand = "Conn"
         ElseIf txtBrand.Text = "Selmer-Paris" Then
-            brand = "Other, Selmer Paris"
+            brand = """Other, Selmer Paris"""
         ElseIf txtBrand.Text = "Selmer Paris" Then
-            brand = "Other, Selmer Paris"
+            brand = """Other, Selmer Paris"""
         Else
             brand = txtBrand.Text
         End If
@@ -234,7 +252,7 @@ Partial Public Class Form1
         SpecificsWriter.WriteLine(txtSKU.Text & ",Finish Material," & txtFinishMaterial.Text & ",,")
         SpecificsWriter.WriteLine(txtSKU.Text & ",Experience Level," & cmbExperienceLevel.Text & ",,")
         ' Set Includes is quoted so commas in the list stay in one field. The other values are
-        ' written without quotes.
+        ' written without quotes, except the Selmer brand above.
         SpecificsWriter.WriteLine(txtSKU.Text & ",Set Includes,""" & txtSetIncludes.Text & """,,")
         SpecificsWriter.WriteLine(txtSKU.Text & ",For Instrument," & txtForInstrument.Text & ",,")
 

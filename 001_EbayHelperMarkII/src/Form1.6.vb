@@ -33,7 +33,7 @@ Partial Public Class Form1
             Case "Alto/Tenor/Baritone Horns"
                 cmbWebsiteCategories.Text = "Euphoniums"
                 cmbeBayCategory.Text = "Baritones~179014"
-                cmbeBayStoreCategory.Text = "Euphonia~13737977"
+                cmbeBayStoreCategory.Text = "Euphonia~13737979"
                 cmbReverbCategory.Text = "Band and Orchestra - Baritone"
                 ReverbCategoryUUID = "aefe60d2-6b9e-461c-9952-85d084f4b919"
                 cmbReverbShippingPolicy.Text = "2851~Euphoniums"
@@ -67,8 +67,8 @@ Partial Public Class Form1
                 cmbeBayCategory.Text = ""
                 ' Cellos clears the shipping policy but leaves ReverbCategoryUUID and
                 ' WeightsAndMeasures from the previous selection.
-                cmbeBayStoreCategory.Text = "Cellos"
-                cmbReverbCategory.Text = "Other Items~4578835017"
+                cmbeBayStoreCategory.Text = "Other Items~4578835017"
+                cmbReverbCategory.Text = ""
                 cmbReverbShippingPolicy.Text = ""
             Case "Clarinets/Basset horns"
                 cmbWebsiteCategories.Text = "Bb Clarinets"

@@ -196,9 +196,9 @@ Partial Public Class Form1
             reader = New StreamReader(filename)
             While reader.EndOfStream = False
                 ' Each line is tab-separated, with the SKU in column 0 and the price in column 2.
-                ' A line with fewer than three fields throws IndexOutOfRangeException and stops
-                ' loading.
+                ' A line with fewer than three fields, such as an empty one, is skipped.
                 Dim line() As String = reader.ReadLine.Split(vbTab)
+                If line.Length < 3 Then Continue While
                 Dim Instrument As New Price
                 Instrument.SKU = line(0)
                 Instrument.b = line(2)
@@ -217,11 +217,12 @@ Partial Public Class Form1
         ' "1234-B", Form2 gets "1234", but the price lookup below uses the full "1234-B".
         Dim SKUs() As String = txtSKU.Text.Split("-")
         aform2.TextBox1.Text = SKUs(0)
+        lblPrices.Text = ""
         Try
 
             Dim pricePaid As String = ""
             ' A SKU missing from Prices throws here and the empty Catch swallows it, so lblPrices
-            ' keeps whatever text it showed before.
+            ' stays empty.
             If Prices(txtSKU.Text) IsNot Nothing Then
                 pricePaid = Prices(txtSKU.Text)
                 lblPrices.Text = "You paid $" + pricePaid

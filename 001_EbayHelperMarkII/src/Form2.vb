@@ -12,13 +12,14 @@ Public Class Form2
         ' the first file with a name wins.
         For Each TemplateFile As String In Directory.GetFiles(My.Settings.TemplateDirectory)
             Try
-                Dim fstrm As New FileStream(TemplateFile, FileMode.Open)
+                Using fstrm As New FileStream(TemplateFile, FileMode.Open)
 
-                Dim currenttemplate As Template = CType(xser.Deserialize(fstrm), Template)
-                ' The template name is both the dictionary key and the list text, which lets the
-                ' double-click handler look the template up from the selected entry.
-                ItemTemplates.Add(currenttemplate.TemplateName, currenttemplate)
-                ListBox1.Items.Add(currenttemplate.TemplateName)
+                    Dim currenttemplate As Template = CType(xser.Deserialize(fstrm), Template)
+                    ' The template name is both the dictionary key and the list text, which lets the
+                    ' double-click handler look the template up from the selected entry.
+                    ItemTemplates.Add(currenttemplate.TemplateName, currenttemplate)
+                    ListBox1.Items.Add(currenttemplate.TemplateName)
+                End Using
             Catch ex As Exception
 
             End Try
@@ -33,8 +34,9 @@ Public Class Form2
             rsfile = New StreamReader(RawItemsFile)
             Do While Not rsfile.EndOfStream
                 ' Each line needs at least four tab-separated fields: SKU, name, an unused third
-                ' field, then the description.
+                ' field, then the description. A shorter line, such as an empty one, is skipped.
                 Dim parse() As String = rsfile.ReadLine.Split(vbTab)
+                If parse.Length < 4 Then Continue Do
                 Dim i As New RawItem
                 i.SKU = parse(0)
                 i.Name = parse(1)
@@ -55,10 +57,13 @@ Public Class Form2
                 End If
 
             Loop
+            rsfile.Close()
         Next
     End Sub
 
     Private Sub ListBox1_DoubleClick(sender As Object, e As EventArgs) Handles ListBox1.DoubleClick
+        ' A double-click on empty space leaves no selection.
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Dim CurrentTemplate As Template = ItemTemplates.Item(ListBox1.SelectedItem.ToString)
         Form1.txtTemplateName.Text = CurrentTemplate.TemplateName
         Form1.txtBodyMaterial.Text = CurrentTemplate.BodyMaterial
@@ -109,6 +114,7 @@ Public Class Form2
     End Sub
 
     Private Sub ListBox2_Click(sender As Object, e As EventArgs) Handles ListBox2.Click
+        If ListBox2.SelectedItem Is Nothing Then Exit Sub
         Dim selector() As String = ListBox2.SelectedItem.ToString.Split(",")
         TextBox4.Text = RawItems.Item(selector(1)).Description
     End Sub
@@ -119,8 +125,8 @@ Public Class Form2
             Dim findmultiword As Boolean = False
             Dim terms() As String
             ' A leading quote marks a phrase search; the first and last characters are dropped, so
-            ' "alto sax" (with its quotes) gives the terms alto and sax.
-            If TextBox2.Text(0) = """" Then
+            ' "alto sax" (with its quotes) gives the terms alto and sax. A lone quote is a plain term.
+            If TextBox2.Text(0) = """" AndAlso TextBox2.Text.Length > 1 Then
                 findmultiword = True
                 terms = TextBox2.Text.Substring(1, TextBox2.Text.Length - 2).Split(" ")
             Else
@@ -144,14 +150,14 @@ Public Class Form2
                     OldItems = Search(term, OldItems)
                 Next
             Else
-                ' The phrase is rebuilt with a trailing space, so "alto sax" searches for "alto
-                ' sax " and matches "alto sax case" but not a name ending in "alto sax".
+                ' The phrase is rebuilt from its terms, so "alto sax" matches "alto sax case" and a
+                ' name ending in "alto sax".
                 Dim searchby As String = ""
                 For Each term In terms
                     searchby = searchby & term
                     searchby = searchby & " "
                 Next
-                OldItems = Search(searchby, OldItems)
+                OldItems = Search(searchby.TrimEnd(" "c), OldItems)
             End If
             For Each item In OldItems.Keys
                 ListBox2.Items.Add(OldItems.Item(item) & "," & item)
@@ -174,6 +180,7 @@ Public Class Form2
     End Function
 
     Private Sub ListBox2_DoubleClick(sender As Object, e As EventArgs) Handles ListBox2.DoubleClick
+        If ListBox2.SelectedItem Is Nothing Then Exit Sub
         Dim selection() As String = ListBox2.SelectedItem.ToString.Split(",")
         Form1.txtName.Text = RawItems.Item(selection(1)).Name
         ' The raw description goes straight into the HTML editor as its body.
@@ -193,7 +200,7 @@ Public Class Form2
             If TextBox2.Text <> "" Then
                 Dim findmultiword As Boolean = False
                 Dim terms() As String
-                If TextBox2.Text(0) = """" Then
+                If TextBox2.Text(0) = """" AndAlso TextBox2.Text.Length > 1 Then
                     findmultiword = True
                     terms = TextBox2.Text.Substring(1, TextBox2.Text.Length - 2).Split(" ")
                 Else
@@ -216,7 +223,7 @@ Public Class Form2
                         searchby = searchby & term
                         searchby = searchby & " "
                     Next
-                    OldItems = Search(searchby, OldItems)
+                    OldItems = Search(searchby.TrimEnd(" "c), OldItems)
                 End If
                 For Each item In OldItems.Keys
                     ListBox2.Items.Add(OldItems.Item(item) & "," & item)
@@ -230,7 +237,7 @@ Public Class Form2
             If TextBox1.Text <> "" Then
                 Dim findmultiword As Boolean = False
                 Dim terms() As String
-                If TextBox1.Text(0) = """" Then
+                If TextBox1.Text(0) = """" AndAlso TextBox1.Text.Length > 1 Then
                     findmultiword = True
                     terms = TextBox1.Text.Substring(1, TextBox1.Text.Length - 2).Split(" ")
                 Else
@@ -255,7 +262,7 @@ Public Class Form2
                         searchby = searchby & term
                         searchby = searchby & " "
                     Next
-                    OldItems = Search(searchby, OldItems)
+                    OldItems = Search(searchby.TrimEnd(" "c), OldItems)
                 End If
                 For Each item In OldItems.Keys
                     ListBox1.Items.Add(OldItems.Item(item))

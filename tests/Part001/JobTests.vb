@@ -51,6 +51,17 @@ Public Class JobTests
         Assert.AreEqual("Tubas~13737978", Form1.cmbeBayStoreCategory.Text)
         Assert.AreEqual("Band and Orchestra - Tubas", Form1.cmbReverbCategory.Text)
         Assert.AreEqual("2844~Tubas", Form1.cmbReverbShippingPolicy.Text)
+        ' Select Photos and Create Only Files set the same values again through dostuff.
+        Form1.cmbCategory.SelectedItem = "Alto/Tenor/Baritone Horns"
+        Assert.AreEqual("Euphonia~13737979", Form1.cmbeBayStoreCategory.Text)
+        Form1.dostuff()
+        Assert.AreEqual("Euphonia~13737979", Form1.cmbeBayStoreCategory.Text)
+        Form1.cmbCategory.SelectedItem = "Cellos"
+        Assert.AreEqual("Other Items~4578835017", Form1.cmbeBayStoreCategory.Text)
+        Assert.AreEqual("", Form1.cmbReverbCategory.Text)
+        Form1.dostuff()
+        Assert.AreEqual("Other Items~4578835017", Form1.cmbeBayStoreCategory.Text)
+        Assert.AreEqual("", Form1.cmbReverbCategory.Text)
     End Sub
 
     <Test>
@@ -121,7 +132,9 @@ Public Class JobTests
     Public Sub SelectingPhotosUploadsThemAndWritesTheFiles()
         Dim sku = "PH" & DateTime.Now.ToString("HHmmssfff")
         Dim photos = Path.Combine(UI.Desktop, "photos")
-        Directory.CreateDirectory(photos)
+        ' An earlier photo of the same name has already been moved aside.
+        Directory.CreateDirectory(Path.Combine(photos, "MovedOriginals"))
+        File.WriteAllText(Path.Combine(photos, "MovedOriginals", "front.jpg"), "earlier")
         Dim files As New List(Of String)
         For Each name In {"front", "back", "bell"}
             Dim photo = Path.Combine(photos, name & ".jpg")
@@ -146,6 +159,8 @@ Public Class JobTests
 
         Assert.IsTrue(File.Exists(Path.Combine(photos, "MovedOriginals", "bell.jpg")))
         Assert.IsFalse(File.Exists(files(0)))
+        Assert.AreEqual("earlier", File.ReadAllText(Path.Combine(photos, "MovedOriginals", "front.jpg")))
+        Assert.IsTrue(File.Exists(Path.Combine(photos, "MovedOriginals", "front(1).jpg")))
         Dim listing As FtpWebRequest = WebRequest.Create("ftp://www.webhost.example/www/music-shop/Pics/" & sku & "/")
         listing.Method = WebRequestMethods.Ftp.ListDirectory
         listing.Credentials = New NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
@@ -180,6 +195,16 @@ Public Class JobTests
         StringAssert.Contains("Logos/Conn.jpg", properties.Last())
         Dim specifics = UI.NewestFileLines(Path.Combine(UI.Desktop, "SellerCloud", "Specifics"))
         Assert.AreEqual("FILES1,MPN,6M,,", specifics(specifics.Length - 11))
+        ' A cello, which has no Reverb shipping policy, that is not listed on eBay: no eBay price
+        ' or condition.
+        Quit()
+        UI.Start(Form1)
+        Form1.txtSKU.Text = "FILES2"
+        Form1.cmbCategory.SelectedItem = "Cellos"
+        Form1.TabControl1.SelectedTab = Form1.TabPage5
+        Form1.Button1.PerformClick()
+        row = UI.NewestFileLines(Path.Combine(UI.Desktop, "SellerCloud", "Properties")).Last().Split(vbTab)
+        Assert.AreEqual(properties(0).Split(vbTab).Length, row.Length)
     End Sub
 
     <Test>

@@ -46,7 +46,7 @@ Public Class RuleTests
         StringAssert.Contains("Brand~C.G. Conn,", WriteRowsFor("Conn"))
         Assert.AreEqual("RULE1,Brand,Conn,,", SpecificsBrand())
         StringAssert.Contains("Brand~Selmer Paris,", WriteRowsFor("Selmer-Paris"))
-        Assert.AreEqual("RULE1,Brand,Other, Selmer Paris,,", SpecificsBrand())
+        Assert.AreEqual("RULE1,Brand,""Other, Selmer Paris"",,", SpecificsBrand())
         StringAssert.Contains("Brand~Buffet Crampon,", WriteRowsFor("Buffet"))
         Assert.AreEqual("RULE1,Brand,Buffet,,", SpecificsBrand())
         WriteRowsFor("C.G. Conn")
@@ -74,7 +74,7 @@ Public Class RuleTests
     <Test>
     Public Sub APropertiesRowHasTheHeadersColumnsInTabAndCommaMode()
         UI.Start(Form1)
-        Form1.txtDescription.BodyHTML = "<p>Bright, even</p>"
+        Form1.txtDescription.BodyHTML = "<p>Bright, even</p>" & vbLf & "<p>Warm</p>"
         Form1.cmbWebsiteCategories.Text = "Alto Saxophones"
         Form1.txteBayConditionDescription.Text = "Clean, played in"
         Dim row = WriteRowsFor("Conn")
@@ -86,8 +86,7 @@ Public Class RuleTests
         Form1.txtDescription.BodyHTML = "<p>Bright, even</p>"
         Form1.cmbWebsiteCategories.Text = "Alto Saxophones"
         Form1.txteBayConditionDescription.Text = "Clean, played in"
-        Form1.txtDescription.Focus()
-        Form1.txtName.Focus()
+        Form1.txteBayDescription.Text = "<p class=""lead"">Bright, even</p>"
         row = WriteRowsFor("Conn")
         header = UI.NewestFileLines(Path.Combine(UI.Desktop, "SellerCloud", "Properties")).First(Function(l) l.StartsWith("ProductId,"))
         Assert.AreEqual(Columns(header, ","c), Columns(row, ","c))
@@ -109,7 +108,7 @@ Public Class RuleTests
     End Sub
 
     <Test>
-    Public Sub ThePriceListKeepsTheFirstPriceAndIgnoresUnknownSkus()
+    Public Sub ThePriceListKeepsTheFirstPriceAndShowsNoneForUnknownSkus()
         File.WriteAllText(Path.Combine(UI.Desktop, "Prices", "twice.txt"),
                           "DUP1" & vbTab & "a" & vbTab & "100" & vbLf & "DUP1" & vbTab & "b" & vbTab & "900" & vbLf)
         UI.Start(Form1)
@@ -120,7 +119,7 @@ Public Class RuleTests
         Form1.txtSKU.Focus()
         Form1.txtSKU.Text = "NOPE1"
         Form1.txtName.Focus()
-        Assert.AreEqual("You paid $100", Form1.lblPrices.Text)
+        Assert.AreEqual("", Form1.lblPrices.Text)
     End Sub
 
     <Test>

@@ -138,7 +138,6 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("<?xml version=""1.0"" encoding=""utf-16""?>
 <ArrayOfString xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:xsd=""http://www.w3.org/2001/XMLSchema"">
   <string>Other Items~4578835017</string>
-  <string>Euphonia~13737977</string>
   <string>Bassoons~13737982</string>
   <string>Brass Mouthpieces and Accessories~4578832017</string>
   <string>Clarinets~13737977</string>
