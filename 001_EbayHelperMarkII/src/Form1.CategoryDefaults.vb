@@ -30,7 +30,7 @@ Partial Public Class Form1
     ''' ReverbCategoryUUID and WeightsAndMeasures from cmbCategory.Text, which must match a case
     ''' label exactly.
     ''' </summary>
-    Public Sub dostuff()
+    Public Sub FillCategoryFields()
         ' Cases that do not assign ReverbCategoryUUID, WeightsAndMeasures or
         ' cmbReverbShippingPolicy leave the values from the previous selection in place. A
         ' category text that matches no case changes nothing at all.
@@ -251,7 +251,7 @@ Partial Public Class Form1
             End If
             ' This runs before the dialog opens so that ReverbCategoryUUID and WeightsAndMeasures
             ' match the chosen category while photos are handled.
-            dostuff()
+            FillCategoryFields()
             ' Selecting one of these categories will set a listing to immediately go on sale.  The field is left blank so it can never go on sale.
             RadioButton1.Enabled = False
             RadioButton2.Enabled = False
@@ -270,8 +270,8 @@ Partial Public Class Form1
             OpenFileDialog1 = Nothing
             GC.Collect()
         Catch ex As Exception
-            ' Any failure, including one from InitializeFiles or dostuff, is shown only as a
-            ' message box, and the click ends without opening the dialog.
+            ' Any failure, including one from InitializeFiles or FillCategoryFields, is shown only as
+            ' a message box, and the click ends without opening the dialog.
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -38,7 +38,7 @@ Partial Public Class Form1
             InitializeFiles()
             Initialized = True
         End If
-        dostuff()
+        FillCategoryFields()
         LogoString = GetLogoString(txtBrand.Text)
         WriteProperties()
         WriteSpecifics()
@@ -201,11 +201,11 @@ Partial Public Class Form1
                 If line.Length < 3 Then Continue While
                 Dim Instrument As New Price
                 Instrument.SKU = line(0)
-                Instrument.b = line(2)
+                Instrument.PricePaid = line(2)
                 ' For a duplicate SKU, the first line read wins, across files in the order
                 ' GetFiles returns them.
                 If Prices.ContainsKey(Instrument.SKU) = False Then
-                    Prices.Add(Instrument.SKU, Instrument.b)
+                    Prices.Add(Instrument.SKU, Instrument.PricePaid)
                 End If
             End While
             reader.Close()
@@ -239,5 +239,5 @@ End Class
 
 Public Class Price
     Public SKU As String
-    Public b As String
+    Public PricePaid As String
 End Class

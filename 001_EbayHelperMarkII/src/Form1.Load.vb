@@ -150,29 +150,29 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub OpenFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Dim I As Integer = 0
-        bForm = New Form3
-        bForm.WindowState = FormWindowState.Maximized
+        photoChooser = New Form3
+        photoChooser.WindowState = FormWindowState.Maximized
         For Each File As String In OpenFileDialog1.FileNames
-            Dim MagicPicture As New Bitmap(File)
-            Dim MagicPicture2 As Bitmap = MagicPicture.Clone
+            Dim LoadedPicture As New Bitmap(File)
+            Dim PictureCopy As Bitmap = LoadedPicture.Clone
             ' The copy is kept, and the picture read from the file is released, so the file can
             ' be moved later.
-            MagicPicture.Dispose()
+            LoadedPicture.Dispose()
 
             I += 1
-            bForm.ImageList1.Images.Add(File, MagicPicture2)
-            bForm.ListView1.Items.Add(File, File)
+            photoChooser.ImageList1.Images.Add(File, PictureCopy)
+            photoChooser.ListView1.Items.Add(File, File)
         Next
-        bForm.ListView1.TileSize = New Size(200, 200)
-        bForm.ListView1.View = View.LargeIcon
+        photoChooser.ListView1.TileSize = New Size(200, 200)
+        photoChooser.ListView1.View = View.LargeIcon
         ' Keeps the preview window in front of this form.
-        bForm.TopMost = True
+        photoChooser.TopMost = True
         ' After this the dialog field is Nothing, so the dialog cannot be used again unless a new
         ' one is created.
         OpenFileDialog1.Dispose()
         OpenFileDialog1 = Nothing
         System.GC.Collect()
-        bForm.Show()
+        photoChooser.Show()
 
     End Sub
 

@@ -7,11 +7,11 @@ Partial Public Class Form1
 
 
    Friend Sub UploadImagesAndCreateFiles(nonselecteditems As List(Of String), selecteditems As List(Of String))
-      ' bForm must not be Nothing when this runs, because it is closed, disposed and cleared here.
-      ' Any later use needs a new Form3.
-      bForm.Close()
-      bForm.Dispose()
-      bForm = Nothing
+      ' photoChooser must not be Nothing when this runs, because it is closed, disposed and cleared
+      ' here. Any later use needs a new Form3.
+      photoChooser.Close()
+      photoChooser.Dispose()
+      photoChooser = Nothing
       GC.Collect()
       Dim nonPrimaryPhotos = New List(Of String)
       Dim index = 1
@@ -53,19 +53,19 @@ Partial Public Class Form1
       Dim translator = New SortedList
       For Each item As String In wholeset
 
-         Dim uploadand As New UploadyThing
+         Dim upload As New UploadyThing
          ' Index runs across the whole set, with unselected photos first. For SKU "X1" with two
          ' unselected photos and one selected, the names are X1/X11.jpg, X1/X12.jpg and
          ' X1/X13.jpg, the last being the selected one.
-         uploadand.FTPAddress = ftpurlstring & txtSKU.Text & "/" & txtSKU.Text & index.ToString & ".jpg"
-         uploadand.LocalAddress = item
+         upload.FTPAddress = ftpurlstring & txtSKU.Text & "/" & txtSKU.Text & index.ToString & ".jpg"
+         upload.LocalAddress = item
          ' The translator is keyed by the original local path, so it has to be filled before
          ' LocalAddress is replaced with the moved path below. SortedList.Add throws on a
          ' duplicate key, so the same file listed twice stops the loop here.
-         translator.Add(uploadand.LocalAddress, uploadand.FTPAddress)
+         translator.Add(upload.LocalAddress, upload.FTPAddress)
 
-         newsetofaddresses.Add(uploadand.FTPAddress)
-         Dim newloc = GetMovedAddress(uploadand.LocalAddress)
+         newsetofaddresses.Add(upload.FTPAddress)
+         Dim newloc = GetMovedAddress(upload.LocalAddress)
          ' The file is moved before it is queued, so the worker uploads from the MovedOriginals
          ' copy. A name that an earlier photo already holds there gets a number, as in
          ' front(1).jpg, so that photo is kept.
@@ -75,9 +75,9 @@ Partial Public Class Form1
             taken += 1
             newloc = Path.ChangeExtension(firstloc, Nothing) & "(" & taken & ")" & Path.GetExtension(firstloc)
          End While
-         File.Move(uploadand.LocalAddress, newloc)
-         uploadand.LocalAddress = newloc
-         uploads.Enqueue(uploadand)
+         File.Move(upload.LocalAddress, newloc)
+         upload.LocalAddress = newloc
+         uploads.Enqueue(upload)
          index = index + 1
       Next
       Dim newnonPrimaryPhotoset = New List(Of String)

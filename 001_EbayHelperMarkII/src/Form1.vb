@@ -79,5 +79,5 @@ Partial Public Class Form1
     Dim separator As Char
     Dim LogoString As String
     Public aform2 As Form2
-    Friend bForm As Form3
+    Friend photoChooser As Form3
 End Class

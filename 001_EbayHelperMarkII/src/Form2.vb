@@ -37,23 +37,23 @@ Public Class Form2
                 ' field, then the description. A shorter line, such as an empty one, is skipped.
                 Dim parse() As String = rsfile.ReadLine.Split(vbTab)
                 If parse.Length < 4 Then Continue Do
-                Dim i As New RawItem
-                i.SKU = parse(0)
-                i.Name = parse(1)
-                i.Description = parse(3)
+                Dim item As New RawItem
+                item.SKU = parse(0)
+                item.Name = parse(1)
+                item.Description = parse(3)
                 ' Items without a description are neither stored nor listed.
-                If i.Description <> "" Then
+                If item.Description <> "" Then
                     Try
                         ' A repeated SKU keeps the first item, but every line still adds its own
                         ' list entry, and each of those entries opens that first item.
-                        RawItems.Add(i.SKU, i)
+                        RawItems.Add(item.SKU, item)
                     Catch ex As Exception
 
                     End Try
                     ' The entry text is Name,SKU, and the click handlers take the second
                     ' comma-separated part as the SKU, so this relies on the name holding no
                     ' comma.
-                    ListBox2.Items.Add(i.Name & "," & i.SKU)
+                    ListBox2.Items.Add(item.Name & "," & item.SKU)
                 End If
 
             Loop

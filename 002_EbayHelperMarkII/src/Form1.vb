@@ -143,7 +143,7 @@ Public Class Form1
 
     End Sub
 
-    Sub dostuff()
+    Sub FillCategoryFields()
     End Sub
 
 

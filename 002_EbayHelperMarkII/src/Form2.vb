@@ -30,16 +30,16 @@ Public Class Form2
         ItemTemplates = New SortedList(Of String, Template)
 
         Dim downloader As New WebClient()
-        Dim vb As String = ""
+        Dim serverList As String = ""
         Dim reader As New System.IO.StreamReader(My.Settings.TemplateDirectory & "\TemplatesList.txt")
 
         Try
             ' A server that cannot be reached leaves its list empty, so nothing is downloaded and
             ' the templates on the desktop are still listed.
-            vb = downloader.DownloadString("http://templates.example/ItemTemplates/TemplatesList.txt")
+            serverList = downloader.DownloadString("http://templates.example/ItemTemplates/TemplatesList.txt")
             ' Each line is name,date, ended by CR LF or LF. A line with no comma or a repeated name
             ' ends the loop, and the entries added before it are kept.
-            For Each value In vb.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            For Each value In serverList.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
                 Dim detail As String() = value.Split(",")
                 ServerTemplateDates.Add(detail(0), detail(1))
             Next

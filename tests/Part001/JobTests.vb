@@ -51,15 +51,15 @@ Public Class JobTests
         Assert.AreEqual("Tubas~13737978", Form1.cmbeBayStoreCategory.Text)
         Assert.AreEqual("Band and Orchestra - Tubas", Form1.cmbReverbCategory.Text)
         Assert.AreEqual("2844~Tubas", Form1.cmbReverbShippingPolicy.Text)
-        ' Select Photos and Create Only Files set the same values again through dostuff.
+        ' Select Photos and Create Only Files set the same values again through FillCategoryFields.
         Form1.cmbCategory.SelectedItem = "Alto/Tenor/Baritone Horns"
         Assert.AreEqual("Euphonia~13737979", Form1.cmbeBayStoreCategory.Text)
-        Form1.dostuff()
+        Form1.FillCategoryFields()
         Assert.AreEqual("Euphonia~13737979", Form1.cmbeBayStoreCategory.Text)
         Form1.cmbCategory.SelectedItem = "Cellos"
         Assert.AreEqual("Other Items~4578835017", Form1.cmbeBayStoreCategory.Text)
         Assert.AreEqual("", Form1.cmbReverbCategory.Text)
-        Form1.dostuff()
+        Form1.FillCategoryFields()
         Assert.AreEqual("Other Items~4578835017", Form1.cmbeBayStoreCategory.Text)
         Assert.AreEqual("", Form1.cmbReverbCategory.Text)
     End Sub
@@ -148,7 +148,7 @@ Public Class JobTests
         Form1.btnSelect24Photos.PerformClick()
         UI.Pump()
 
-        Dim chooser = Form1.bForm
+        Dim chooser = Form1.photoChooser
         Assert.AreEqual(3, chooser.ListView1.Items.Count)
         chooser.ListView1.Items(2).Selected = True
         chooser.Button1.PerformClick()

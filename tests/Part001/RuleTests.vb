@@ -30,7 +30,7 @@ Public Class RuleTests
         Form1.cmbeBayShippingPolicy.Text = "Medium3000~90629424021"
         Form1.TabControl1.SelectedTab = Form1.TabPage5
         Form1.cmbCategory.Text = "Saxophones"
-        Form1.dostuff()
+        Form1.FillCategoryFields()
         Form1.Button1.PerformClick()
         Return UI.NewestFileLines(Path.Combine(UI.Desktop, "SellerCloud", "Properties")).Last()
     End Function
