@@ -149,7 +149,6 @@ Partial Public Class Form1
     ''' and the item's image key, which links each tile to its picture.
     ''' </summary>
     Private Sub OpenFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
-        Dim I As Integer = 0
         photoChooser = New Form3
         photoChooser.WindowState = FormWindowState.Maximized
         For Each File As String In OpenFileDialog1.FileNames
@@ -158,8 +157,6 @@ Partial Public Class Form1
             ' The copy is kept, and the picture read from the file is released, so the file can
             ' be moved later.
             LoadedPicture.Dispose()
-
-            I += 1
             photoChooser.ImageList1.Images.Add(File, PictureCopy)
             photoChooser.ListView1.Items.Add(File, File)
         Next

@@ -10,15 +10,15 @@ Partial Public Class Form1
     Public Sub WriteProperties()
         Dim Description As String = txtDescription.BodyHTML
         ' Tabs, CR and LF are removed so the HTML stays in one field of a one-line row.
-        Description = Description.Replace(Chr(9), "")
+        Description = Description.Replace(vbTab, "")
         Description = Description.Replace(vbCrLf, "")
-        Description = Description.Replace(Chr(13), "")
-        Description = Description.Replace(Chr(10), "")
+        Description = Description.Replace(vbCr, "")
+        Description = Description.Replace(vbLf, "")
         Dim eBayDescription As String = txteBayDescription.Text
-        eBayDescription = eBayDescription.Replace(Chr(9), "")
+        eBayDescription = eBayDescription.Replace(vbTab, "")
         eBayDescription = eBayDescription.Replace(vbCrLf, "")
-        eBayDescription = eBayDescription.Replace(Chr(13), "")
-        eBayDescription = eBayDescription.Replace(Chr(10), "")
+        eBayDescription = eBayDescription.Replace(vbCr, "")
+        eBayDescription = eBayDescription.Replace(vbLf, "")
         ' Unless RadioButton1 is checked, each description opens a quoted field, so its commas stay
         ' in one column; its own quotes are doubled. The quote that closes it follows the logo.
         If RadioButton1.Checked = False Then

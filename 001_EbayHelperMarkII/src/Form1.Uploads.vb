@@ -90,12 +90,12 @@ Partial Public Class Form1
          ' Lookups use original paths, so Photos and nonPrimaryPhotos must hold the same strings
          ' that were passed in.
          If translator.ContainsKey(photo) Then
-            recreatesetofaddresses.Add(CStr(translator(photo)))
+            recreatesetofaddresses.Add(translator(photo))
          End If
       Next
       For Each nonprimaryphoto In nonPrimaryPhotos
          If translator.ContainsKey(nonprimaryphoto) Then
-            newnonPrimaryPhotoset.Add(CStr(translator(nonprimaryphoto)))
+            newnonPrimaryPhotoset.Add(translator(nonprimaryphoto))
          End If
       Next
 
@@ -386,7 +386,7 @@ Partial Public Class Form1
          ' checked, it gets no id at all.
          Case Else
             If val = False Then
-               CreateWebsiteCategories = "" & "261183001959"
+               CreateWebsiteCategories = "261183001959"
             End If
       End Select
       If RadioButton1.Checked = False Then

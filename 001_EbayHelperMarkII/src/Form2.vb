@@ -14,7 +14,7 @@ Public Class Form2
             Try
                 Using fstrm As New FileStream(TemplateFile, FileMode.Open)
 
-                    Dim currenttemplate As Template = CType(xser.Deserialize(fstrm), Template)
+                    Dim currenttemplate As Template = xser.Deserialize(fstrm)
                     ' The template name is both the dictionary key and the list text, which lets the
                     ' double-click handler look the template up from the selected entry.
                     ItemTemplates.Add(currenttemplate.TemplateName, currenttemplate)
@@ -25,8 +25,7 @@ Public Class Form2
             End Try
         Next
         ' Places this window against the right edge of Form1, level with its top.
-        Dim lo As New Point(Form1.Location.X + Form1.Width, Form1.Location.Y)
-        Me.Location = lo
+        Me.Location = New Point(Form1.Location.X + Form1.Width, Form1.Location.Y)
     End Sub
     Private Sub InitializeRawItems()
         Dim rsfile As StreamReader

@@ -66,7 +66,7 @@ Public Class Form1
                     End Try
                 End If
                 form4.ProgressBar1.Value += 1
-                If form4.ProgressBar1.Value = 100 Then
+                If form4.ProgressBar1.Value = form4.ProgressBar1.Maximum Then
                     form4.ProgressBar1.Value = 0
                 End If
             End While
