@@ -1,7 +1,7 @@
 ' Stand-in for the commercial BaiqiSoft MstHtmlEditor control, which needs Windows' HTML engine.
 ' It is a plain multi-line text box: the HTML body is edited as text, and BodyHTML gets and sets it.
 ' The licence key, toolbar switches and data source are kept as plain properties and do nothing.
-Namespace BaiqiSoft.HtmlEditorControl
+Namespace Global.BaiqiSoft.HtmlEditorControl
     Public Class MstHtmlEditor
         Inherits TextBox
 

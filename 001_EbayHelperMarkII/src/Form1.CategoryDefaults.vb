@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports System.DirectoryServices
-Imports MstHtmlEditor
+Imports BaiqiSoft.HtmlEditorControl
 Imports System.Drawing.Imaging
 Imports System.Data.SqlClient
 Imports SixLabors.ImageSharp

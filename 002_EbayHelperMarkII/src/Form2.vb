@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Net
 Imports System.Xml.Serialization
-Imports MstHtmlEditor
+Imports BaiqiSoft.HtmlEditorControl
 
 
 ''' <summary>
