@@ -30,7 +30,7 @@ Partial Public Class Form1
       For Each item2 In selecteditems
          Photos.Add(item2)
       Next
-      Dim recreatesetofaddresses = New List(Of String)
+      Dim newPrimaryPhotoset = New List(Of String)
 
 
       GC.Collect()
@@ -90,7 +90,7 @@ Partial Public Class Form1
          ' Lookups use original paths, so Photos and nonPrimaryPhotos must hold the same strings
          ' that were passed in.
          If translator.ContainsKey(photo) Then
-            recreatesetofaddresses.Add(translator(photo))
+            newPrimaryPhotoset.Add(translator(photo))
          End If
       Next
       For Each nonprimaryphoto In nonPrimaryPhotos
@@ -101,7 +101,7 @@ Partial Public Class Form1
 
       WriteProperties()
 
-      Writeimages(recreatesetofaddresses.ToArray, newnonPrimaryPhotoset.ToArray)
+      Writeimages(newPrimaryPhotoset.ToArray, newnonPrimaryPhotoset.ToArray)
 
       WriteSpecifics()
 
@@ -114,7 +114,7 @@ Partial Public Class Form1
       ' Photos is a field, so it is emptied only after Writeimages has taken copies of the address
       ' lists.
       Photos.Clear()
-      recreatesetofaddresses.Clear()
+      newPrimaryPhotoset.Clear()
 
    End Sub
 

@@ -59,21 +59,21 @@ Public Class Form2
         reader = Nothing
         GC.Collect()
 
-        Dim server As String
+        Dim templatename As String
         Dim sdate As Date
         Dim clientdate As Date
         ' Download when the server has a name unknown locally or a later date for it. An equal or
         ' earlier date keeps the local file.
-        For Each server In ServerTemplateDates.Keys
-            If ClientTemplateDates.ContainsKey(server) = False Then
-                DownloadTemplate(server)
+        For Each templatename In ServerTemplateDates.Keys
+            If ClientTemplateDates.ContainsKey(templatename) = False Then
+                DownloadTemplate(templatename)
             Else
                 ' The stored text is converted to Date using the current culture, and text that is
                 ' not a date throws.
-                sdate = ServerTemplateDates.Item(server)
-                clientdate = ClientTemplateDates.Item(server)
+                sdate = ServerTemplateDates.Item(templatename)
+                clientdate = ClientTemplateDates.Item(templatename)
                 If sdate > clientdate Then
-                    DownloadTemplate(server)
+                    DownloadTemplate(templatename)
                 End If
             End If
         Next
